@@ -574,11 +574,11 @@ Partial Module Commons
                             STATUS_File_Destinazione(dest_ID) = JOB_Cartella_di_Destinazione & "\" & Microsoft.VisualBasic.Right(i, i.Length - 3)
                         Else
                             ' Questo rappresenta le directory a partire dalla 2 sotto-cartella
-                            source_path = InStrRev(k, "\")
+                            source_path = InStrRev(k, Path.DirectorySeparatorChar)
                             Dim pp As String
                             pp = Mid(i, source_path, Len(i))
-                            ' pp always starts with "\", so the destination folder must not end
-                            ' with one.
+                            ' pp always starts with the directory separator, so the destination
+                            ' folder must not end with one.
                             STATUS_File_Destinazione(dest_ID) = JOB_Cartella_di_Destinazione & pp
                         End If
 

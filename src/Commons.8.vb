@@ -1,11 +1,5 @@
 Partial Module Commons
     ''' <summary>
-    ''' The limit is in bytes: 8 * 1024 * 1024 = 8,388,608. Its formatted text goes into the
-    ''' log-size tooltip, so a new value shows up in every language.
-    ''' </summary>
-    Public Const MaxMBLog As Long = 8 * 1024 * 1024
-
-    ''' <summary>
     ''' Sets the captions and tooltips of the monitor section for the language in OPZ_Linguaggio. It
     ''' writes to controls on Main, so it must run on the UI thread. The whole table is rebuilt on
     ''' each call and only one row is read.

@@ -72,9 +72,9 @@ Partial Module Commons
     Public JOB_Custom_Stringa As String = "0000000000"
     Public JOB_Modalita_Dimensioni As String = "ALL"
     Public JOB_Dimensioni_INF As String = "0"
-    Public JOB_Dimensioni_INF_Unita_di_Misura As String = "KB"
+    Public JOB_Dimensioni_INF_Unita_di_Misura As String = "1"
     Public JOB_Dimensioni_SUP As String = "0"
-    Public JOB_Dimensioni_SUP_Unita_di_Misura As String = "MB"
+    Public JOB_Dimensioni_SUP_Unita_di_Misura As String = "2"
     Public JOB_Comando_Da_Eseguire As String = ""
     Public JOB_File_Da_Eseguire As String = ""
 
@@ -347,6 +347,10 @@ Partial Module Commons
             Next objMgmt
         Catch e As System.Management.ManagementException
             MSGBOX_SHOW_ERROR(e, FUNCNAME, Err.Number, True)
+            Found_UUID = "00000000-0000-0000-0000-000000000000"
+        Catch e As Exception
+            ' Any other failure of the query (under Mono WMI throws NotImplementedException at
+            ' every call) gives the same zero UUID, without an error box.
             Found_UUID = "00000000-0000-0000-0000-000000000000"
         End Try
         If Verboso = True Then WRITE(">> " + Found_UUID)

@@ -361,7 +361,9 @@ Public Class SEZ_FILE
                             If Folder_Ori.Length = 3 Then
                                 STATUS_File_Destinazione(Pos_N_File_Ori) = JOB_Cartella_di_Destinazione & "\" & Right(File_Ori, File_Ori.Length - 3)
                             Else
-                                STATUS_File_Destinazione(Pos_N_File_Ori) = JOB_Cartella_di_Destinazione & "\" & Mid(File_Ori, Len(Folder_Ori) - 1, File_Ori.Length)
+                                ' Keeps the source folder's own name, as THE_LIST_DEST_CREATOR does:
+                                ' "C:\Data\a.txt" goes to "E:\Out\Data\a.txt".
+                                STATUS_File_Destinazione(Pos_N_File_Ori) = JOB_Cartella_di_Destinazione & Mid(File_Ori, InStrRev(Folder_Ori, Path.DirectorySeparatorChar), File_Ori.Length)
                             End If
                         End If
                         Application.DoEvents()
@@ -866,14 +868,15 @@ Public Class SEZ_FILE
         SEZ_LOG.SUBROUTINE(Nome_Routine & " -> " & File_Da_Eseguire)
 
         Try
-            Diagnostics.Process.Start(Environment.GetFolderPath(Environment.SpecialFolder.System) & "\notepad.exe")
+            Diagnostics.Process.Start(File_Da_Eseguire)
         Catch ex As Exception
             MSGBOX_SHOW_ERROR(ex, Nome_Routine, Err().Number, True)
         End Try
     End Sub
     ''' <summary>
-    ''' Reads File_Origine in buffer-sized chunks while updating the buffer gauge and progress bars.
-    ''' Returns the bytes read, the existing destination's length when it is kept, or -1 on failure.
+    ''' Copies File_Origine to File_Destinazione in buffer-sized chunks while updating the buffer
+    ''' gauge and progress bars. Returns the bytes copied, the existing destination's length when it
+    ''' is kept, or -1 on failure.
     ''' </summary>
     Public Shared Function FILE_COPY(File_Origine As String, File_Destinazione As String, Optional Sovrascrivi_Destinazione As Boolean = False, Optional Lingua As Byte = 1, Optional Modalita_Errore As Boolean = False) As Long
         Dim Current_Routine As New Diagnostics.StackTrace
@@ -931,6 +934,7 @@ Public Class SEZ_FILE
                     TIME_SLEEP(150)
 
                     '   COPY PROCESS
+                    Dim aFile_Destinazione As FileStream = File.Create(File_Destinazione)
                     D_e_s_t_i_n_a_z_i_o_n_e = aFile_Origine.Length
 
                     Dim Readed As Integer
@@ -942,6 +946,7 @@ Public Class SEZ_FILE
                     While aFile_Origine.Position < D_e_s_t_i_n_a_z_i_o_n_e
 
                         Readed = aFile_Origine.Read(BufferZero, 0, Magic_number_Custom_bound_buffer_value)
+                        aFile_Destinazione.Write(BufferZero, 0, Readed)
                         O_r_i_g_i_n_s = aFile_Origine.Position
 
                         STATUS_DIM_TMP_curr = O_r_i_g_i_n_s
@@ -979,6 +984,7 @@ Public Class SEZ_FILE
                             Progresso_Parziale(1, 1)
                         End If
                     End While
+                    aFile_Destinazione.Close()
 
                 End Using
                 '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
@@ -1005,7 +1011,7 @@ Public Class SEZ_FILE
         End Try
     End Function
     ''' <summary>
-    ''' Reads and reports progress as FILE_COPY does, then deletes File_Origine. An exception raised
+    ''' Copies and reports progress as FILE_COPY does, then deletes File_Origine. An exception raised
     ''' before Kill leaves the source in place.
     ''' </summary>
     Public Shared Function FILE_CUT(File_Origine As String, File_Destinazione As String, Optional Sovrascrivi_Destinazione As Boolean = False, Optional Lingua As Byte = 1, Optional Modalita_Errore As Boolean = False) As Long
@@ -1054,6 +1060,7 @@ Public Class SEZ_FILE
                     TIME_SLEEP(150)
 
                     '   COPY PROCESS
+                    Dim aFile_Destinazione As FileStream = File.Create(File_Destinazione)
                     D_e_s_t_i_n_a_z_i_o_n_e = aFile_Origine.Length
 
                     Dim Readed As Integer
@@ -1063,6 +1070,7 @@ Public Class SEZ_FILE
                     While aFile_Origine.Position < D_e_s_t_i_n_a_z_i_o_n_e
 
                         Readed = aFile_Origine.Read(BufferZero, 0, Magic_number_Custom_bound_buffer_value)
+                        aFile_Destinazione.Write(BufferZero, 0, Readed)
                         O_r_i_g_i_n_s = aFile_Origine.Position
 
                         STATUS_DIM_TMP_curr = O_r_i_g_i_n_s
@@ -1090,6 +1098,7 @@ Public Class SEZ_FILE
                             Progresso_Parziale(1, 1)
                         End If
                     End While
+                    aFile_Destinazione.Close()
 
                 End Using
                 '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
@@ -1117,8 +1126,8 @@ Public Class SEZ_FILE
         End Try
     End Function
     ''' <summary>
-    ''' Feeds the file's length into the progress totals and returns it. A missing file throws in
-    ''' FileLen, returns -1 and stops the job.
+    ''' Sends the file to the recycle bin, feeds its length into the progress totals and returns it.
+    ''' A missing file throws in FileLen, returns -1 and stops the job.
     ''' </summary>
     Public Shared Function FILE_RECICLE(File_Origine As String) As Long
         Dim Current_Routine As New Diagnostics.StackTrace
@@ -1129,6 +1138,8 @@ Public Class SEZ_FILE
         Dim contatore As Long = 0
         Try
             Dim Size As Long = FileLen(File_Origine)
+            ' Cestino is Visual Basic's FileIO.FileSystem on Windows, the stand-in in stubs/ elsewhere.
+            Cestino.DeleteFile(File_Origine, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
             PROGRESS_BAR_P_DIM_PARZIALE = Size
             STATUS_DIM_TMP_curr = Size
 
@@ -1164,8 +1175,8 @@ Public Class SEZ_FILE
         End Try
     End Function
     ''' <summary>
-    ''' Feeds the file's length into the progress totals and returns it. A missing file throws in
-    ''' FileLen, returns -1 and stops the job.
+    ''' Deletes the file permanently, feeds its length into the progress totals and returns it. A
+    ''' missing file throws in FileLen, returns -1 and stops the job.
     ''' </summary>
     Public Shared Function FILE_KILL(File_Origine As String) As Long
         Dim Current_Routine As New Diagnostics.StackTrace
@@ -1176,6 +1187,7 @@ Public Class SEZ_FILE
         Dim contatore As Long = 0
         Try
             Dim Size As Long = FileLen(File_Origine)
+            Kill(File_Origine)
             PROGRESS_BAR_P_DIM_PARZIALE = Size
             STATUS_DIM_TMP_curr = Size
 
@@ -1247,8 +1259,10 @@ Public Class SEZ_FILE
         lingua(6, L) = "Обнаружен общий размер файла"
 
 
-        ' The drive checked is the first two characters of the system directory, e.g. "C:".
+        ' The drive checked is the first two characters of the system directory, e.g. "C:". Where
+        ' the platform reports no system directory (Mono), it is the root of the program's folder.
         Dim Drive As String = Left(System.Environment.SystemDirectory.ToString, 2)
+        If Drive = "" Then Drive = IO.Path.GetPathRoot(My.Application.Info.DirectoryPath)
         Dim Unita_Destinazione_free As Long = My.Computer.FileSystem.GetDriveInfo(Drive).TotalFreeSpace
         Dim Unita_Destinazione_total As Long = My.Computer.FileSystem.GetDriveInfo(Drive).TotalSize
 

@@ -1,4 +1,340 @@
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' True while the close box's question is open, so a second close (or the End inside
+    ''' EXIT_FROM_MOVEBOT) does not ask again.
+    ''' </summary>
+    Private Chiusura As Boolean = False
+
+#Region "START-UP AND CLOSING"
+    ''' <summary>
+    ''' The start: options (created when missing), the DEMO state, the default job (created when
+    ''' missing), the times and the monitor, the panels ready and the status timers running. The
+    ''' licence comes last, so that on the first start its lock of the panels stays on.
+    ''' </summary>
+    Private Sub Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Dim st As New StackTrace
+        SEZ_LOG.SUBROUTINE("{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}")
+        SEZ_LOG.WRITE(My.Application.Info.Title & " " & My.Application.Info.Version.ToString)
+        SEZ_LOG.LINE("━"c, 60, 0)
+
+        SEZ_OPZ.LOAD()
+        CODE_VALIDATOR()
+        SEZ_JOB.LOAD(Default_Path_JOB)
+        SEZ_TIME.LOAD()
+        MONITOR_RESET_VALUE()
+        JOB_STARTED_PANEL_ACTIVED(True, True, False, False, True)
+        SEZ_LIC.SHOW_LICENCE(OPZ_Linguaggio)
+
+        Monitor_Status_Timer.Start()
+        Status_Timer_Flash.Start()
+        Timer_LED_Checking.Start()
+    End Sub
+
+    ''' <summary>
+    ''' Once the window is on screen: the updates page when "Show updates" is on, and the job when
+    ''' its auto-start is on (SET_START returns only when the job stops).
+    ''' </summary>
+    Private Sub Main_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        If OPZ_CheckUpdate = 1 Then SEZ_FOLD.OPEN(My.Settings.Aggiornamenti)
+        If CheckBox_JOB_AUTO.Checked Then SET_START()
+    End Sub
+
+    ''' <summary>
+    ''' The user's close goes through EXIT_FROM_MOVEBOT, which ends the program itself on Yes; when
+    ''' it returns, the answer was No or a job is running, and the window stays open. Other closes
+    ''' (Application.Restart of FULL_RESET, system shutdown) pass.
+    ''' </summary>
+    Private Sub Main_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        If e.CloseReason <> CloseReason.UserClosing Or Chiusura Then Return
+        Chiusura = True
+        e.Cancel = Not EXIT_FROM_MOVEBOT()
+        Chiusura = False
+    End Sub
+
+    Private Sub EsciToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EsciToolStripMenuItem.Click, ToolStripMenuItem3.Click
+        EXIT_FROM_MOVEBOT()
+    End Sub
+#End Region
+
+#Region "TIMERS"
+    ''' <summary>
+    ''' The status strip, and the monitor's figures while a job runs.
+    ''' </summary>
+    Private Sub Monitor_Status_Timer_Tick(sender As Object, e As EventArgs) Handles Monitor_Status_Timer.Tick
+        Label_DOWN_Orologio.Text = Now.ToString
+        Label_DOWN_RAM.Text = BYTE_Converter(Process.GetCurrentProcess.WorkingSet64, 2)
+        If IO.Directory.Exists(JOB_Cartella_di_Destinazione) Then
+            Dim Disco As New IO.DriveInfo(IO.Path.GetPathRoot(JOB_Cartella_di_Destinazione))
+            Dest_Disk_Label.Text = Disco.Name
+            Disk_Space_Free_Label.Text = BYTE_Converter(Disco.AvailableFreeSpace, 2)
+        End If
+        FileN_Laberl.Text = MONITOR_Num_File
+
+        If STATUS_JOB_is_STARTED Then
+            Label_Mon_Num_File.Text = MONITOR_Num_File
+            Label_Mon_Dim_File.Text = MONITOR_Dim_File
+            Label_Mon_DimFileCurr.Text = BYTE_Converter(STATUS_DIMFILE_CURR, 2)
+            Label_Mon_Cycle.Text = MONITOR_Cycle
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' One second less to the next start; SHOW_COUNTDOWN stops this timer once it has run out.
+    ''' </summary>
+    Private Sub Timer_ContoAllaRovescia_Tick(sender As Object, e As EventArgs) Handles Timer_ContoAllaRovescia.Tick
+        STATUS_TIME_CONTO_ALLA_ROVESCIA -= 1
+        Label_Mon_Next_Start.Text = SEZ_TIME.SHOW_COUNTDOWN()
+    End Sub
+
+    Private Sub Timer_Cronometro_Tick(sender As Object, e As EventArgs) Handles Timer_Cronometro.Tick
+        STATUS_TIME_CRONOSECONDI += 1
+        MONITOR_Time_Passed = New TimeSpan(0, 0, STATUS_TIME_CRONOSECONDI).ToString
+        Label_Mon_Time_Passed.Text = MONITOR_Time_Passed
+    End Sub
+
+    ''' <summary>
+    ''' The bytes handled since the last tick, per second, and their average. SET_START zeroes
+    ''' STATUS_SPEED_AVG: a new job starts a new average. The runner restarts its byte count from 0
+    ''' at each cycle, so a drop counts as no speed.
+    ''' </summary>
+    Private Sub Timer_SpeedCalc_Tick(sender As Object, e As EventArgs) Handles Timer_SpeedCalc.Tick
+        If STATUS_SPEED_AVG = 0 Then STATUS_SPEED_SUM = 0 : STATUS_SPEED_CNT = 0
+        STATUS_SPEED_Calc = Math.Max(0, STATUS_Byte_Elab_CORRENTI - STATUS_Byte_Elab_TEMP) * 1000 / Timer_SpeedCalc.Interval
+        STATUS_Byte_Elab_TEMP = STATUS_Byte_Elab_CORRENTI
+        STATUS_SPEED_Elaborazione = STATUS_SPEED_Calc
+        STATUS_SPEED_SUM += STATUS_SPEED_Calc
+        STATUS_SPEED_CNT += 1
+        STATUS_SPEED_AVG = STATUS_SPEED_SUM / STATUS_SPEED_CNT
+        MONITOR_Speed = BYTE_Converter(STATUS_SPEED_Elaborazione, 2) & "/s"
+        Label_Mon_Speed.Text = MONITOR_Speed
+        Label_Mon_Average_Speed.Text = BYTE_Converter(STATUS_SPEED_AVG, 2) & "/s"
+    End Sub
+
+    ''' <summary>
+    ''' ImageList_LED: 0 red, 1 green, 3 yellow, 8 grey (off).
+    ''' </summary>
+    Private Sub Timer_LED_Checking_Tick(sender As Object, e As EventArgs) Handles Timer_LED_Checking.Tick
+        If STATUS_is_CHECKING And Label_LED_Checking.ImageIndex <> 3 Then Label_LED_Checking.ImageIndex = 3 Else Label_LED_Checking.ImageIndex = 8
+    End Sub
+
+    ''' <summary>
+    ''' ERROR_CHECKING switches this timer on when the check-up finds errors and off when it passes.
+    ''' </summary>
+    Private Sub Timer_LED_Error_Tick(sender As Object, e As EventArgs) Handles Timer_LED_Error.Tick
+        If Label_LED_Error.ImageIndex <> 0 Then Label_LED_Error.ImageIndex = 0 Else Label_LED_Error.ImageIndex = 8
+    End Sub
+
+    ''' <summary>
+    ''' Each SEZ_LOG.WRITE switches this timer on: one tick lights the LED, the next puts it out and
+    ''' stops the timer.
+    ''' </summary>
+    Private Sub Timer_LED_LOG_Tick(sender As Object, e As EventArgs) Handles Timer_LED_LOG.Tick
+        If Label_LED_Log.ImageIndex <> 1 Then
+            Label_LED_Log.ImageIndex = 1
+        Else
+            Label_LED_Log.ImageIndex = 8
+            Timer_LED_LOG.Enabled = False
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The monitor LED blinks while a job runs; the counter and stopwatch LEDs show whether their
+    ''' timers run; the error LED is out while its timer is off.
+    ''' </summary>
+    Private Sub Status_Timer_Flash_Tick(sender As Object, e As EventArgs) Handles Status_Timer_Flash.Tick
+        If STATUS_JOB_is_STARTED And Label_Timer_Status.ImageIndex = 1 Then Label_Timer_Status.ImageIndex = 8 Else Label_Timer_Status.ImageIndex = 1
+        If Timer_ContoAllaRovescia.Enabled Then Label_Timer_Counter.ImageIndex = 1 Else Label_Timer_Counter.ImageIndex = 8
+        If Timer_Cronometro.Enabled Then Label_Timer_Stopwatch.ImageIndex = 1 Else Label_Timer_Stopwatch.ImageIndex = 8
+        If Not Timer_LED_Error.Enabled Then Label_LED_Error.ImageIndex = 8
+    End Sub
+#End Region
+
+#Region "TRAY AND MINI MONITOR"
+    Private Sub PutiInTraybarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PutiInTraybarToolStripMenuItem.Click, ToolStripMenuItem2.Click
+        PUT_IN_TRAYBAR()
+    End Sub
+
+    Private Sub Button_HIDE_Click(sender As Object, e As EventArgs) Handles Button_HIDE.Click
+        Hide()
+        MiniMonitorForm.Show()
+    End Sub
+
+    ''' <summary>
+    ''' The tray menu's first item brings the window back, as the mini monitor's Main button does.
+    ''' </summary>
+    Private Sub ToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ToolStripMenuItem1.Click
+        WindowState = FormWindowState.Normal
+        ShowInTaskbar = True
+        Visible = True
+        Show()
+    End Sub
+#End Region
+
+#Region "LANGUAGES AND OPTIONS"
+    ''' <summary>
+    ''' The items in the order of every message table: EN IT FR DE ES PT RU = 0 … 6. The choice is
+    ''' kept in mvbt.opz by SEZ_OPZ.SAVE (Apply and save, or the exit).
+    ''' </summary>
+    Private Sub Lingua_Click(sender As Object, e As EventArgs) Handles EnglishToolStripMenuItem.Click, ItalianoToolStripMenuItem.Click, FrançaisToolStripMenuItem.Click, DeutschToolStripMenuItem.Click, EspañolToolStripMenuItem.Click, PortuguêsToolStripMenuItem.Click, РусскийToolStripMenuItem.Click
+        OPZ_Linguaggio = Array.IndexOf({EnglishToolStripMenuItem, ItalianoToolStripMenuItem, FrançaisToolStripMenuItem, DeutschToolStripMenuItem, EspañolToolStripMenuItem, PortuguêsToolStripMenuItem, РусскийToolStripMenuItem}, sender)
+        SEZ_LOG.WRITE(SEZ_OPZ.SELECT_LANGUAGE())
+        TRADUCI_TUTTO()
+    End Sub
+
+    ''' <summary>
+    ''' Flips a 0/1 option, checks its menu item as SEZ_OPZ.LOAD does (only 1 checks it) and logs it.
+    ''' </summary>
+    Private Function OPZ_TOGGLE(Valore As Byte, Voce As ToolStripMenuItem) As Byte
+        If Valore = 1 Then Valore = 0 Else Valore = 1
+        Voce.Checked = (Valore = 1)
+        SEZ_LOG.WRITE(Voce.Text & " -> " & Voce.Checked.ToString)
+        Return Valore
+    End Function
+
+    Private Sub AvviaConWindowsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AvviaConWindowsToolStripMenuItem.Click
+        OPZ_AutoStart = OPZ_TOGGLE(OPZ_AutoStart, AvviaConWindowsToolStripMenuItem)
+        If OPZ_AutoStart = 1 Then REG_EXE_ADDSTART(Application.ProductName, Application.ExecutablePath) Else REG_EXE_REMOVESTART(Application.ProductName)
+    End Sub
+
+    Private Sub AvviaInTrayBarToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AvviaInTrayBarToolStripMenuItem.Click
+        OPZ_AutoTray = OPZ_TOGGLE(OPZ_AutoTray, AvviaInTrayBarToolStripMenuItem)
+    End Sub
+
+    Private Sub AltaVisibilitàToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AltaVisibilitàToolStripMenuItem.Click
+        OPZ_AltaVisibilita = OPZ_TOGGLE(OPZ_AltaVisibilita, AltaVisibilitàToolStripMenuItem)
+        SEZ_OPZ.HIGH_VIEW(OPZ_AltaVisibilita)
+    End Sub
+
+    Private Sub CheckUpdateShowToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles CheckUpdateShowToolStripMenuItem.Click
+        OPZ_CheckUpdate = OPZ_TOGGLE(OPZ_CheckUpdate, CheckUpdateShowToolStripMenuItem)
+    End Sub
+
+    Private Sub AutoKILL_ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AutoKILL_ToolStripMenuItem.Click
+        OPZ_Log_AutoKill = OPZ_TOGGLE(OPZ_Log_AutoKill, AutoKILL_ToolStripMenuItem)
+    End Sub
+
+    ''' <summary>
+    ''' Default options (after the question), then applied to the window by LOAD.
+    ''' </summary>
+    Private Sub ResetToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ResetToolStripMenuItem1.Click
+        SEZ_OPZ.DEFAULT_VALUE()
+        SEZ_OPZ.LOAD()
+    End Sub
+
+    Private Sub ApplicaESalvaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ApplicaESalvaToolStripMenuItem.Click
+        SEZ_OPZ.SAVE()
+    End Sub
+
+    Private Sub MostraOPZToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MostraOPZToolStripMenuItem.Click
+        SEZ_OPZ.SHOW()
+    End Sub
+
+    Private Sub ResetToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ResetToolStripMenuItem.Click
+        FULL_RESET()
+    End Sub
+#End Region
+
+#Region "LOG PANEL"
+    Private Sub ToolStripButtonVisualizza_Click(sender As Object, e As EventArgs) Handles ToolStripButtonVisualizza.Click
+        SEZ_FOLD.OPEN(Log_Path)
+    End Sub
+
+    ''' <summary>
+    ''' Deletes the log file; the next line written creates it again.
+    ''' </summary>
+    Private Sub ToolStripButtonElimina_Click(sender As Object, e As EventArgs) Handles ToolStripButtonElimina.Click
+        If IO.File.Exists(Log_Path) Then Kill(Log_Path)
+        STATUS_LOG_FileLen = 0
+        Label25.Text = BYTE_Converter(STATUS_LOG_FileLen, 2)
+    End Sub
+
+    ''' <summary>
+    ''' Clears the window only, not the log file.
+    ''' </summary>
+    Private Sub ToolStripButton_CleanR_Click(sender As Object, e As EventArgs) Handles ToolStripButton_CleanR.Click
+        RegistroListBox.Items.Clear()
+        Global_Rows_Counter = 0
+        Label27.Text = Global_Rows_Counter.ToString
+    End Sub
+
+    ''' <summary>
+    ''' Classic style: black background, green ink.
+    ''' </summary>
+    Private Sub CheckBox4_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox4.CheckedChanged
+        If CheckBox4.Checked Then
+            OPZ_ClassicLOG = 1
+            RegistroListBox.BackColor = Color.Black
+            RegistroListBox.ForeColor = Color.Lime
+        Else
+            OPZ_ClassicLOG = 0
+            RegistroListBox.BackColor = Color.FromKnownColor(KnownColor.Window)
+            RegistroListBox.ForeColor = Color.FromKnownColor(KnownColor.WindowText)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Larger font: 10 pt instead of 8 pt.
+    ''' </summary>
+    Private Sub CheckBox5_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox5.CheckedChanged
+        If CheckBox5.Checked Then OPZ_DoubleFontLOG = 1 Else OPZ_DoubleFontLOG = 0
+        RegistroListBox.Font = New Font(RegistroListBox.Font.FontFamily, If(CheckBox5.Checked, 10, 8))
+    End Sub
+#End Region
+
+#Region "EXPANSIONS, LICENCE, ABOUT"
+    ''' <summary>
+    ''' The main window stays locked while the window is open; its own Closing unlocks it
+    ''' (ALL_PANEL_OnOFF).
+    ''' </summary>
+    Private Sub APRI_FINESTRA(Finestra As Form)
+        ALL_PANEL_OnOFF(False)
+        Finestra.TopMost = True
+        Finestra.Show()
+    End Sub
+
+    Private Sub AcquistaPotenziamentiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AcquistaPotenziamentiToolStripMenuItem.Click, SbloccaLingueToolStripMenuItem.Click, SbloccaAutoKillLOGToolStripMenuItem.Click
+        APRI_FINESTRA(ImprovementsForm)
+    End Sub
+
+    Private Sub InserisciCodiciDiSbloccoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles InserisciCodiciDiSbloccoToolStripMenuItem.Click, ToolStripButton_UnLock.Click
+        APRI_FINESTRA(UnlockForm)
+    End Sub
+
+    Private Sub LicenzaDusoToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LicenzaDusoToolStripMenuItem.Click
+        SEZ_LIC.SHOW_LICENCE(OPZ_Linguaggio, True)
+    End Sub
+
+    ''' <summary>
+    ''' Modal, so the window comes back however the box is closed (its close box does not unlock).
+    ''' </summary>
+    Private Sub AboutToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AboutToolStripMenuItem.Click
+        AboutBox1.ShowDialog()
+    End Sub
+#End Region
+
+#Region "WEB PAGES"
+    ' The addresses are application settings (My Project\Settings.settings), set in the .exe.config.
+    Private Sub PaginaWebToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PaginaWebToolStripMenuItem.Click
+        SEZ_FOLD.OPEN(My.Settings.PaginaWeb)
+    End Sub
+
+    Private Sub FacebookToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FacebookToolStripMenuItem.Click
+        SEZ_FOLD.OPEN(My.Settings.Facebook)
+    End Sub
+
+    Private Sub FreeIconToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles FreeIconToolStripMenuItem.Click
+        SEZ_FOLD.OPEN(My.Settings.FreeIcon)
+    End Sub
+
+    Private Sub AggiornamentiToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AggiornamentiToolStripMenuItem.Click
+        SEZ_FOLD.OPEN(My.Settings.Aggiornamenti)
+    End Sub
+
+    Private Sub MiniGuidaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles MiniGuidaToolStripMenuItem.Click
+        SEZ_FOLD.OPEN(My.Settings.MiniGuida)
+    End Sub
+#End Region
+
 End Class

@@ -585,6 +585,7 @@ Partial Class Main
         'ToolStrip1
         '
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripLabel_JOB, Me.ToolStripSeparator1, Me.ToolStripButton_LOADj, Me.ToolStripButton_SAVEj, Me.ToolStripButton_OpenJobCust, Me.ToolStripButton_SaveJobCust, Me.ToolStripButton_RESETj, Me.ToolStripButton_Show_curr, Me.ToolStripButton_UnLock, Me.ToolStripLabel1})
+        Me.ToolStrip1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStrip1.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 24)
         Me.ToolStrip1.Name = "ToolStrip1"
@@ -757,14 +758,14 @@ Partial Class Main
         Me.GroupBox_FOLDERS.Controls.Add(Me.PictureBox_EnableFolders)
         Me.GroupBox_FOLDERS.Location = New System.Drawing.Point(5, 54)
         Me.GroupBox_FOLDERS.Name = "GroupBox_FOLDERS"
-        Me.GroupBox_FOLDERS.Size = New System.Drawing.Size(330, 290)
+        Me.GroupBox_FOLDERS.Size = New System.Drawing.Size(340, 290)
         Me.GroupBox_FOLDERS.TabIndex = 3
         Me.GroupBox_FOLDERS.Text = "FOLDERS"
         '
         'PictureBox_EnableFolders
         '
         Me.PictureBox_EnableFolders.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox_EnableFolders.Location = New System.Drawing.Point(306, 0)
+        Me.PictureBox_EnableFolders.Location = New System.Drawing.Point(316, 0)
         Me.PictureBox_EnableFolders.Name = "PictureBox_EnableFolders"
         Me.PictureBox_EnableFolders.Size = New System.Drawing.Size(16, 16)
         Me.PictureBox_EnableFolders.TabIndex = 0
@@ -778,17 +779,18 @@ Partial Class Main
         Me.GroupBox3.Controls.Add(Me.ToolStrip4)
         Me.GroupBox3.Location = New System.Drawing.Point(6, 18)
         Me.GroupBox3.Name = "GroupBox3"
-        Me.GroupBox3.Size = New System.Drawing.Size(318, 182)
+        Me.GroupBox3.Size = New System.Drawing.Size(328, 182)
         Me.GroupBox3.TabIndex = 1
         Me.GroupBox3.Text = "Select source folders:"
         '
         'ToolStrip4
         '
         Me.ToolStrip4.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_ADD, Me.ToolStripButton_REMOVE, Me.ToolStripButton_OPEN, Me.ToolStripButton_RemALL})
+        Me.ToolStrip4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStrip4.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.ToolStrip4.Location = New System.Drawing.Point(3, 16)
         Me.ToolStrip4.Name = "ToolStrip4"
-        Me.ToolStrip4.Size = New System.Drawing.Size(312, 25)
+        Me.ToolStrip4.Size = New System.Drawing.Size(322, 25)
         Me.ToolStrip4.TabIndex = 0
         Me.ToolStrip4.Text = "ToolStrip4"
         '
@@ -831,7 +833,7 @@ Partial Class Main
         Me.ListBox_Folders.IntegralHeight = False
         Me.ListBox_Folders.Location = New System.Drawing.Point(6, 44)
         Me.ListBox_Folders.Name = "ListBox_Folders"
-        Me.ListBox_Folders.Size = New System.Drawing.Size(306, 108)
+        Me.ListBox_Folders.Size = New System.Drawing.Size(316, 108)
         Me.ListBox_Folders.TabIndex = 1
         '
         'Label8
@@ -845,7 +847,7 @@ Partial Class Main
         '
         'Label7
         '
-        Me.Label7.Location = New System.Drawing.Point(232, 155)
+        Me.Label7.Location = New System.Drawing.Point(242, 155)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(80, 18)
         Me.Label7.TabIndex = 3
@@ -858,17 +860,18 @@ Partial Class Main
         Me.GroupBox4.Controls.Add(Me.ToolStrip5)
         Me.GroupBox4.Location = New System.Drawing.Point(6, 204)
         Me.GroupBox4.Name = "GroupBox4"
-        Me.GroupBox4.Size = New System.Drawing.Size(318, 80)
+        Me.GroupBox4.Size = New System.Drawing.Size(328, 80)
         Me.GroupBox4.TabIndex = 2
         Me.GroupBox4.Text = "Select destination folder:"
         '
         'ToolStrip5
         '
         Me.ToolStrip5.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton13, Me.ToolStripButton14})
+        Me.ToolStrip5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStrip5.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.ToolStrip5.Location = New System.Drawing.Point(3, 16)
         Me.ToolStrip5.Name = "ToolStrip5"
-        Me.ToolStrip5.Size = New System.Drawing.Size(312, 25)
+        Me.ToolStrip5.Size = New System.Drawing.Size(322, 25)
         Me.ToolStrip5.TabIndex = 0
         Me.ToolStrip5.Text = "ToolStrip5"
         '
@@ -894,7 +897,7 @@ Partial Class Main
         Me.Cartella_Dest_Label.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
         Me.Cartella_Dest_Label.Location = New System.Drawing.Point(6, 46)
         Me.Cartella_Dest_Label.Name = "Cartella_Dest_Label"
-        Me.Cartella_Dest_Label.Size = New System.Drawing.Size(306, 24)
+        Me.Cartella_Dest_Label.Size = New System.Drawing.Size(316, 24)
         Me.Cartella_Dest_Label.TabIndex = 1
         Me.Cartella_Dest_Label.Text = ""
         Me.Cartella_Dest_Label.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -909,14 +912,14 @@ Partial Class Main
         Me.GroupBox_EXT.Controls.Add(Me.PictureBox_EnableEXT)
         Me.GroupBox_EXT.Location = New System.Drawing.Point(5, 348)
         Me.GroupBox_EXT.Name = "GroupBox_EXT"
-        Me.GroupBox_EXT.Size = New System.Drawing.Size(330, 346)
+        Me.GroupBox_EXT.Size = New System.Drawing.Size(340, 346)
         Me.GroupBox_EXT.TabIndex = 4
         Me.GroupBox_EXT.Text = "EXTENSIONS OF FILES"
         '
         'PictureBox_EnableEXT
         '
         Me.PictureBox_EnableEXT.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.PictureBox_EnableEXT.Location = New System.Drawing.Point(306, 0)
+        Me.PictureBox_EnableEXT.Location = New System.Drawing.Point(316, 0)
         Me.PictureBox_EnableEXT.Name = "PictureBox_EnableEXT"
         Me.PictureBox_EnableEXT.Size = New System.Drawing.Size(16, 16)
         Me.PictureBox_EnableEXT.TabIndex = 0
@@ -959,7 +962,7 @@ Partial Class Main
         Me.Panel1.Controls.Add(Me.SF_frequenti)
         Me.Panel1.Location = New System.Drawing.Point(24, 58)
         Me.Panel1.Name = "Panel1"
-        Me.Panel1.Size = New System.Drawing.Size(298, 190)
+        Me.Panel1.Size = New System.Drawing.Size(308, 190)
         Me.Panel1.TabIndex = 3
         '
         'SF_frequenti
@@ -1079,7 +1082,7 @@ Partial Class Main
         Me.Panel2.Controls.Add(Me.TextBox_EXTs)
         Me.Panel2.Location = New System.Drawing.Point(8, 270)
         Me.Panel2.Name = "Panel2"
-        Me.Panel2.Size = New System.Drawing.Size(314, 70)
+        Me.Panel2.Size = New System.Drawing.Size(324, 70)
         Me.Panel2.TabIndex = 5
         '
         'TextBox_EXTs
@@ -1089,16 +1092,17 @@ Partial Class Main
         Me.TextBox_EXTs.Multiline = True
         Me.TextBox_EXTs.Name = "TextBox_EXTs"
         Me.TextBox_EXTs.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.TextBox_EXTs.Size = New System.Drawing.Size(314, 45)
+        Me.TextBox_EXTs.Size = New System.Drawing.Size(324, 45)
         Me.TextBox_EXTs.TabIndex = 0
         '
         'ToolStrip2
         '
         Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_load_EXT, Me.ToolStripButton_save_EXT, Me.ToolStripButton_clean_EXT})
+        Me.ToolStrip2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStrip2.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.ToolStrip2.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip2.Name = "ToolStrip2"
-        Me.ToolStrip2.Size = New System.Drawing.Size(314, 25)
+        Me.ToolStrip2.Size = New System.Drawing.Size(324, 25)
         Me.ToolStrip2.TabIndex = 1
         Me.ToolStrip2.Text = "ToolStrip2"
         '
@@ -1136,7 +1140,7 @@ Partial Class Main
         Me.GroupBox_COMMAND.Controls.Add(Me.RadioButton_TAGLIA)
         Me.GroupBox_COMMAND.Controls.Add(Me.RadioButton_COPIA)
         Me.GroupBox_COMMAND.Controls.Add(Me.PictureBox_EnableCommand)
-        Me.GroupBox_COMMAND.Location = New System.Drawing.Point(339, 54)
+        Me.GroupBox_COMMAND.Location = New System.Drawing.Point(349, 54)
         Me.GroupBox_COMMAND.Name = "GroupBox_COMMAND"
         Me.GroupBox_COMMAND.Size = New System.Drawing.Size(330, 168)
         Me.GroupBox_COMMAND.TabIndex = 5
@@ -1230,6 +1234,7 @@ Partial Class Main
         'ToolStrip3
         '
         Me.ToolStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton_LOAD, Me.ToolStripButton_TRY, Me.ToolStripButton_SHOW, Me.ToolStripButton_RESET})
+        Me.ToolStrip3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStrip3.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.ToolStrip3.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip3.Name = "ToolStrip3"
@@ -1292,7 +1297,7 @@ Partial Class Main
         Me.GroupBox_DIM_FILT.Controls.Add(Me.RadioButton_SUP)
         Me.GroupBox_DIM_FILT.Controls.Add(Me.RadioButton_ALL_dim)
         Me.GroupBox_DIM_FILT.Controls.Add(Me.PictureBox_EnableDIM)
-        Me.GroupBox_DIM_FILT.Location = New System.Drawing.Point(339, 226)
+        Me.GroupBox_DIM_FILT.Location = New System.Drawing.Point(349, 226)
         Me.GroupBox_DIM_FILT.Name = "GroupBox_DIM_FILT"
         Me.GroupBox_DIM_FILT.Size = New System.Drawing.Size(330, 160)
         Me.GroupBox_DIM_FILT.TabIndex = 6
@@ -1368,7 +1373,6 @@ Partial Class Main
         Me.NumericUpDown_INF.Name = "NumericUpDown_INF"
         Me.NumericUpDown_INF.Size = New System.Drawing.Size(80, 20)
         Me.NumericUpDown_INF.TabIndex = 6
-        Me.NumericUpDown_INF.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'ComboBox_INF
         '
@@ -1397,7 +1401,6 @@ Partial Class Main
         Me.NumericUpDown_SUP.Name = "NumericUpDown_SUP"
         Me.NumericUpDown_SUP.Size = New System.Drawing.Size(80, 20)
         Me.NumericUpDown_SUP.TabIndex = 9
-        Me.NumericUpDown_SUP.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'ComboBox_SUP
         '
@@ -1418,7 +1421,7 @@ Partial Class Main
         Me.GroupBox_TIME.Controls.Add(Me.Panel5)
         Me.GroupBox_TIME.Controls.Add(Me.RadioButton_TMODE)
         Me.GroupBox_TIME.Controls.Add(Me.PictureBox_EnableTimer)
-        Me.GroupBox_TIME.Location = New System.Drawing.Point(339, 390)
+        Me.GroupBox_TIME.Location = New System.Drawing.Point(349, 390)
         Me.GroupBox_TIME.Name = "GroupBox_TIME"
         Me.GroupBox_TIME.Size = New System.Drawing.Size(330, 204)
         Me.GroupBox_TIME.TabIndex = 7
@@ -1499,7 +1502,6 @@ Partial Class Main
         Me.NumericUpDown_TEMPO.Name = "NumericUpDown_TEMPO"
         Me.NumericUpDown_TEMPO.Size = New System.Drawing.Size(80, 20)
         Me.NumericUpDown_TEMPO.TabIndex = 3
-        Me.NumericUpDown_TEMPO.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.NumericUpDown_TEMPO.Value = New Decimal(New Integer() {1, 0, 0, 0})
         '
         'Label11
@@ -1593,7 +1595,7 @@ Partial Class Main
         Me.GroupBox_SNIFF.Controls.Add(Me.Label1)
         Me.GroupBox_SNIFF.Controls.Add(Me.CheckBox_SNIFFER)
         Me.GroupBox_SNIFF.Controls.Add(Me.PictureBox_EnableSniffer)
-        Me.GroupBox_SNIFF.Location = New System.Drawing.Point(339, 598)
+        Me.GroupBox_SNIFF.Location = New System.Drawing.Point(349, 598)
         Me.GroupBox_SNIFF.Name = "GroupBox_SNIFF"
         Me.GroupBox_SNIFF.Size = New System.Drawing.Size(330, 96)
         Me.GroupBox_SNIFF.TabIndex = 8
@@ -1699,7 +1701,7 @@ Partial Class Main
         Me.GroupBox_Status_MONITOR.Controls.Add(Me.Label6)
         Me.GroupBox_Status_MONITOR.Controls.Add(Me.Label_Mon_Next_Start)
         Me.GroupBox_Status_MONITOR.Controls.Add(Me.Label4)
-        Me.GroupBox_Status_MONITOR.Location = New System.Drawing.Point(673, 54)
+        Me.GroupBox_Status_MONITOR.Location = New System.Drawing.Point(683, 54)
         Me.GroupBox_Status_MONITOR.Name = "GroupBox_Status_MONITOR"
         Me.GroupBox_Status_MONITOR.Size = New System.Drawing.Size(330, 300)
         Me.GroupBox_Status_MONITOR.TabIndex = 9
@@ -1934,7 +1936,7 @@ Partial Class Main
         Me.GroupBox_LED.Controls.Add(Me.Label_Timer_Stopwatch)
         Me.GroupBox_LED.Controls.Add(Me.Label_Timer_Speed)
         Me.GroupBox_LED.Controls.Add(Me.Label_Timer_Status)
-        Me.GroupBox_LED.Location = New System.Drawing.Point(673, 358)
+        Me.GroupBox_LED.Location = New System.Drawing.Point(683, 358)
         Me.GroupBox_LED.Name = "GroupBox_LED"
         Me.GroupBox_LED.Size = New System.Drawing.Size(330, 108)
         Me.GroupBox_LED.TabIndex = 10
@@ -2041,7 +2043,7 @@ Partial Class Main
         Me.GroupBox_CHECKUP.Controls.Add(Me.CheckBox_FileList)
         Me.GroupBox_CHECKUP.Controls.Add(Me.CheckBox_VERBOSE)
         Me.GroupBox_CHECKUP.Controls.Add(Me.Button_CHECK)
-        Me.GroupBox_CHECKUP.Location = New System.Drawing.Point(673, 470)
+        Me.GroupBox_CHECKUP.Location = New System.Drawing.Point(683, 470)
         Me.GroupBox_CHECKUP.Name = "GroupBox_CHECKUP"
         Me.GroupBox_CHECKUP.Size = New System.Drawing.Size(330, 80)
         Me.GroupBox_CHECKUP.TabIndex = 11
@@ -2083,7 +2085,7 @@ Partial Class Main
         Me.GroupBox_DASH.Controls.Add(Me.CheckBox_JOB_AUTO)
         Me.GroupBox_DASH.Controls.Add(Me.Button_HIDE)
         Me.GroupBox_DASH.Controls.Add(Me.Panel7)
-        Me.GroupBox_DASH.Location = New System.Drawing.Point(673, 554)
+        Me.GroupBox_DASH.Location = New System.Drawing.Point(683, 554)
         Me.GroupBox_DASH.Name = "GroupBox_DASH"
         Me.GroupBox_DASH.Size = New System.Drawing.Size(330, 140)
         Me.GroupBox_DASH.TabIndex = 12
@@ -2170,9 +2172,9 @@ Partial Class Main
         Me.GroupBox_LOG.Controls.Add(Me.ToolStrip6)
         Me.GroupBox_LOG.Controls.Add(Me.Panel6)
         Me.GroupBox_LOG.Controls.Add(Me.RegistroListBox)
-        Me.GroupBox_LOG.Location = New System.Drawing.Point(1007, 54)
+        Me.GroupBox_LOG.Location = New System.Drawing.Point(1017, 54)
         Me.GroupBox_LOG.Name = "GroupBox_LOG"
-        Me.GroupBox_LOG.Size = New System.Drawing.Size(330, 640)
+        Me.GroupBox_LOG.Size = New System.Drawing.Size(320, 640)
         Me.GroupBox_LOG.TabIndex = 13
         Me.GroupBox_LOG.Text = "EVENT LOG"
         '
@@ -2184,7 +2186,7 @@ Partial Class Main
         Me.RegistroListBox.IntegralHeight = False
         Me.RegistroListBox.Location = New System.Drawing.Point(3, 41)
         Me.RegistroListBox.Name = "RegistroListBox"
-        Me.RegistroListBox.Size = New System.Drawing.Size(324, 512)
+        Me.RegistroListBox.Size = New System.Drawing.Size(314, 512)
         Me.RegistroListBox.TabIndex = 0
         '
         'Panel6
@@ -2198,7 +2200,7 @@ Partial Class Main
         Me.Panel6.Dock = System.Windows.Forms.DockStyle.Bottom
         Me.Panel6.Location = New System.Drawing.Point(3, 553)
         Me.Panel6.Name = "Panel6"
-        Me.Panel6.Size = New System.Drawing.Size(324, 84)
+        Me.Panel6.Size = New System.Drawing.Size(314, 84)
         Me.Panel6.TabIndex = 1
         '
         'CheckBox4
@@ -2232,7 +2234,7 @@ Partial Class Main
         '
         'Label25
         '
-        Me.Label25.Location = New System.Drawing.Point(180, 44)
+        Me.Label25.Location = New System.Drawing.Point(170, 44)
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(140, 18)
         Me.Label25.TabIndex = 3
@@ -2250,7 +2252,7 @@ Partial Class Main
         '
         'Label27
         '
-        Me.Label27.Location = New System.Drawing.Point(180, 63)
+        Me.Label27.Location = New System.Drawing.Point(170, 63)
         Me.Label27.Name = "Label27"
         Me.Label27.Size = New System.Drawing.Size(140, 18)
         Me.Label27.TabIndex = 5
@@ -2260,10 +2262,11 @@ Partial Class Main
         'ToolStrip6
         '
         Me.ToolStrip6.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButtonVisualizza, Me.ToolStripButtonElimina, Me.ToolStripButton_FileList, Me.ToolStripButton_CleanR})
+        Me.ToolStrip6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!)
         Me.ToolStrip6.GripStyle = System.Windows.Forms.ToolStripGripStyle.Hidden
         Me.ToolStrip6.Location = New System.Drawing.Point(3, 16)
         Me.ToolStrip6.Name = "ToolStrip6"
-        Me.ToolStrip6.Size = New System.Drawing.Size(324, 25)
+        Me.ToolStrip6.Size = New System.Drawing.Size(314, 25)
         Me.ToolStrip6.TabIndex = 2
         Me.ToolStrip6.Text = "ToolStrip6"
         '
@@ -2397,8 +2400,8 @@ Partial Class Main
         '
         'Main
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
         Me.ClientSize = New System.Drawing.Size(1342, 720)
         Me.Controls.Add(Me.GroupBox_LOG)
         Me.Controls.Add(Me.GroupBox_DASH)

@@ -13,6 +13,8 @@ Public Class JobTests
     Private Shared Function Window() As Main
         Commons.OPZ_Mostra_MSG = 0
         Dim f As Main = MoveBOT_2020.My.MyProject.Forms.Main
+        ' The pickers' Text, which SEZ_TIME parses, is empty until their window handles exist.
+        Dim h As IntPtr = f.DateTimePicker_ORARIO.Handle : h = f.DateTimePicker_DATA.Handle
         f.CheckBox_VERBOSE.Checked = False
         f.ListBox_Folders.Items.Clear()
         f.RadioButton_ALL_file.Checked = True

@@ -1,11 +1,9 @@
 ''' <summary>
-''' The file commands through Commons.THE_RUNNER, on folders made under a temp dir: the window's
-''' controls are set as the user sets them, then SEZ_JOB.SET_VAR, SEZ_FILE.FULL_SCAN and the runner,
-''' as a cycle of the job does once its check-up has passed.
+''' The file commands through Commons.THE_RUNNER, on folders made under a temp dir, as a cycle of the
+''' job runs them once its check-up has passed.
 ''' </summary>
 Public Class RunnerTests
     Implements IDisposable
-    Private ReadOnly F As Main = MoveBOT_2020.My.MyProject.Forms.Main
     Private ReadOnly Radice As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
     Private ReadOnly Src As String = Path.Combine(Radice, "src")
     Private ReadOnly Files As String() = {"a.txt", "b.bin", Path.Combine("sub", "c.txt")}
@@ -26,17 +24,17 @@ Public Class RunnerTests
         Directory.Delete(Radice, True)
     End Sub
 
-    Private Function Run(Comando As RadioButton, Optional Sovrascrivi As Boolean = True) As Long
+    ' The job as SEZ_JOB.SET_VAR leaves it from the window: one source, the destination, all files
+    ' of any size, the command and the overwrite rule; then the scan and the runner.
+    Private Function Run(Comando As String, Optional Sovrascrivi As Byte = 1) As Long
         OPZ_Mostra_MSG = 0 ' an error is logged and never waits on a box
-        F.ListBox_Folders.Items.Clear()
-        F.ListBox_Folders.Items.Add(Src)
-        F.Cartella_Dest_Label.Text = Path.Combine(Radice, "dst")
-        For Each r As RadioButton In {F.RadioButton_COPIA, F.RadioButton_TAGLIA, F.RadioButton_CESTINA, F.RadioButton_ELIMINA, F.RadioButton_ESEGUI}
-            r.Checked = r Is Comando
-        Next
-        F.CheckBox_OVERWRITE.Checked = Sovrascrivi
+        JOB_Cartelle_di_Origine = {Src}
+        JOB_Cartella_di_Destinazione = Path.Combine(Radice, "dst")
+        JOB_Estensioni_Personalizzate = "*.*"
+        JOB_Modalita_Dimensioni = "ALL"
+        JOB_Comando_Da_Eseguire = Comando
+        OPZ_Sovrascrittura = Sovrascrivi
         STATUS_JOB_is_STOPPED = False
-        SEZ_JOB.SET_VAR(False, "")
         Assert.Equal(0, SEZ_FILE.FULL_SCAN(False, True))
         STATUS_CHECKUP_OK = True
         Return THE_RUNNER()
@@ -48,7 +46,7 @@ Public Class RunnerTests
 
     <Fact>
     Public Sub Copy_leaves_byte_identical_copies()
-        Assert.Equal(3L, Run(F.RadioButton_COPIA))
+        Assert.Equal(3L, Run("COP"))
         For Each Nome In Files
             Assert.Equal(File.ReadAllBytes(Path.Combine(Src, Nome)), File.ReadAllBytes(Dest(Nome)))
         Next
@@ -58,7 +56,7 @@ Public Class RunnerTests
     Public Sub Copy_keeps_an_existing_destination_when_overwrite_is_off()
         Directory.CreateDirectory(Path.GetDirectoryName(Dest(Files(0))))
         File.WriteAllText(Dest(Files(0)), "old")
-        Run(F.RadioButton_COPIA, False)
+        Run("COP", 0)
         Assert.Equal("old", File.ReadAllText(Dest(Files(0))))
         Assert.Equal("gamma", File.ReadAllText(Dest(Files(2))))
     End Sub
@@ -66,7 +64,7 @@ Public Class RunnerTests
     <Fact>
     Public Sub Move_leaves_only_the_destination()
         Dim Prima As Byte() = File.ReadAllBytes(Path.Combine(Src, Files(1)))
-        Assert.Equal(3L, Run(F.RadioButton_TAGLIA))
+        Assert.Equal(3L, Run("MOV"))
         Assert.Empty(Directory.GetFiles(Src, "*", SearchOption.AllDirectories))
         Assert.Equal(Prima, File.ReadAllBytes(Dest(Files(1))))
         Assert.Equal("gamma", File.ReadAllText(Dest(Files(2))))
@@ -77,7 +75,7 @@ Public Class RunnerTests
         Dim Home As String = Environment.GetEnvironmentVariable("HOME")
         Environment.SetEnvironmentVariable("HOME", Radice) ' the stand-in's trash, not the real one
         Try
-            Assert.Equal(3L, Run(F.RadioButton_CESTINA))
+            Assert.Equal(3L, Run("CES"))
         Finally
             Environment.SetEnvironmentVariable("HOME", Home)
         End Try
@@ -90,7 +88,7 @@ Public Class RunnerTests
 
     <Fact>
     Public Sub Delete_removes_the_files()
-        Assert.Equal(3L, Run(F.RadioButton_ELIMINA))
+        Assert.Equal(3L, Run("ELI"))
         Assert.Empty(Directory.GetFiles(Radice, "*", SearchOption.AllDirectories))
     End Sub
 End Class

@@ -1,0 +1,87 @@
+''' <summary>
+''' The job's sections set through the window's controls (their handlers run SET_VAR), then the
+''' scan and the check-up read the JOB_* variables. Error boxes are off (OPZ_Mostra_MSG = 0).
+''' </summary>
+Public Class SectionTests
+
+    Private ReadOnly f As Main = MoveBOT_2020.My.MyProject.Forms.Main
+    Private ReadOnly Cartella As String = Path.Combine(Path.GetTempPath(), "mvb_sez_" & Guid.NewGuid.ToString("N"))
+
+    Public Sub New()
+        OPZ_Mostra_MSG = 0
+        ' The pickers' Text, which SEZ_TIME parses, is empty until their window handles exist.
+        Dim h As IntPtr = f.DateTimePicker_ORARIO.Handle : h = f.DateTimePicker_DATA.Handle
+    End Sub
+
+    Private Function Scansiona() As String
+        SEZ_FILE.FULL_SCAN(False, True)
+        Return String.Join(",", STATUS_File_Origine.Select(Function(p) Path.GetFileName(p)).OrderBy(Function(p) p))
+    End Function
+
+    <Fact>
+    Public Sub Extension_and_size_modes_change_which_files_the_scan_picks()
+        Directory.CreateDirectory(Cartella)
+        File.WriteAllBytes(Path.Combine(Cartella, "a.txt"), New Byte(99) {})
+        File.WriteAllBytes(Path.Combine(Cartella, "b.mp3"), New Byte(2999) {})
+        File.WriteAllBytes(Path.Combine(Cartella, "c.txt"), New Byte(599) {})
+        f.ListBox_Folders.Items.Clear()
+        f.ListBox_Folders.Items.Add(Cartella)
+        f.RadioButton_ALL_dim.Checked = True
+        f.RadioButton_COMMON.Checked = True
+        f.RadioButton_ALL_file.Checked = True
+        Assert.Equal("a.txt,b.mp3,c.txt", Scansiona())
+
+        ' Common groups: documents only.
+        f.RadioButton_COMMON.Checked = True
+        f.SF_documenti.Checked = True
+        Assert.False(f.Panel2.Enabled)
+        Assert.Equal("a.txt,c.txt", Scansiona())
+
+        ' Custom list, saved to ep_movebot.cfg, cleared and loaded back.
+        f.RadioButton_CUSTOM.Checked = True
+        f.TextBox_EXTs.Text = "mp3"
+        f.ToolStripButton_save_EXT.PerformClick()
+        f.ToolStripButton_clean_EXT.PerformClick()
+        Assert.Equal("", JOB_Estensioni_Personalizzate)
+        f.ToolStripButton_load_EXT.PerformClick()
+        Assert.Equal("b.mp3", Scansiona())
+
+        ' Sizes, all extensions: at least 1 KB, at most 1 KB, between 200 bytes and 1 KB.
+        f.RadioButton_ALL_file.Checked = True
+        f.NumericUpDown_SUP.Value = 1 : f.ComboBox_SUP.SelectedIndex = 1
+        f.NumericUpDown_INF.Value = 1 : f.ComboBox_INF.SelectedIndex = 1
+        f.RadioButton_SUP.Checked = True
+        Assert.False(f.NumericUpDown_INF.Enabled)
+        Assert.Equal("b.mp3", Scansiona())
+        f.RadioButton_INF.Checked = True
+        Assert.Equal("a.txt,c.txt", Scansiona())
+        f.NumericUpDown_INF.Value = 200 : f.ComboBox_INF.SelectedIndex = 0
+        f.RadioButton_TRA.Checked = True
+        Assert.Equal("c.txt", Scansiona())
+        f.RadioButton_ALL_dim.Checked = True
+        Assert.Equal("a.txt,b.mp3,c.txt", Scansiona())
+        Directory.Delete(Cartella, True)
+    End Sub
+
+    <Fact>
+    Public Sub Check_up_reports_a_missing_source_in_the_log()
+        Directory.CreateDirectory(Cartella)
+        f.ListBox_Folders.Items.Clear()
+        f.ListBox_Folders.Items.Add(Path.Combine(Cartella, "missing"))
+        f.Cartella_Dest_Label.Text = Cartella
+        f.CheckBox_VERBOSE.Checked = False
+        f.RadioButton_TMODE.Checked = True
+        f.RegistroListBox.Items.Clear()
+
+        SET_CHECK()
+        Assert.False(STATUS_CHECKUP_OK)
+        Assert.Contains(f.RegistroListBox.Items.Cast(Of Object), Function(l) l.ToString.Contains("N00E0002"))
+
+        ' The file list of the same source: the folder's error goes to the log.
+        f.RegistroListBox.Items.Clear()
+        f.ToolStripButton_FileList.PerformClick()
+        Assert.Contains(f.RegistroListBox.Items.Cast(Of Object), Function(l) l.ToString.Contains("missing"))
+        Directory.Delete(Cartella, True)
+    End Sub
+
+End Class

@@ -141,7 +141,7 @@ Partial Module Commons
             Main.GroupBox_DIM_FILT.Enabled = False
             Main.GroupBox_CHECKUP.Enabled = False
             Main.GroupBox_TIME.Enabled = False
-            Main.CheckBox_SNIFFER.Enabled = False
+            Main.GroupBox_SNIFF.Enabled = False
             Main.GroupBox_DASH.Enabled = False
             Main.Panel6.Enabled = False
         End If

@@ -1078,8 +1078,8 @@ Partial Class Main
         '
         'Panel2
         '
-        Me.Panel2.Controls.Add(Me.ToolStrip2)
         Me.Panel2.Controls.Add(Me.TextBox_EXTs)
+        Me.Panel2.Controls.Add(Me.ToolStrip2)
         Me.Panel2.Location = New System.Drawing.Point(8, 270)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(324, 70)

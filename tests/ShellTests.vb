@@ -14,8 +14,13 @@ Public Class ShellTests
         For Each f As String In {OPZ_Path, Default_Path_JOB, Lic_Path}
             If File.Exists(f) Then File.Delete(f)
         Next
-        ' Raises Main.Load, as the window's first Show does.
-        GetType(Form).GetMethod("OnLoad", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(m, {EventArgs.Empty})
+        ' The window's first Show raises Main.Load; when another test has shown it already, Load is
+        ' raised again. (The pickers' texts, which the job's handlers read, exist once it is shown.)
+        If m.Visible Then
+            GetType(Form).GetMethod("OnLoad", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(m, {EventArgs.Empty})
+        Else
+            m.Show()
+        End If
 
         Assert.True(File.Exists(OPZ_Path))
         Assert.True(File.Exists(Default_Path_JOB))
@@ -62,13 +67,15 @@ Public Class ShellTests
     <Fact>
     Public Sub Start_with_the_system_writes_and_removes_the_registry_value()
         Const RUN As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Run"
+        ' The value's name is the program's product name (Application.ProductName in its own code).
+        Dim nome As String = GetType(Main).Assembly.GetCustomAttribute(Of AssemblyProductAttribute)().Product
         OPZ_AutoStart = 0
         m.AvviaConWindowsToolStripMenuItem.PerformClick()
-        Assert.Equal(Application.ExecutablePath, Registry.CurrentUser.OpenSubKey(RUN).GetValue(Application.ProductName))
+        Assert.Equal(Application.ExecutablePath, Registry.CurrentUser.OpenSubKey(RUN).GetValue(nome))
         Assert.True(m.AvviaConWindowsToolStripMenuItem.Checked)
 
         m.AvviaConWindowsToolStripMenuItem.PerformClick()
-        Assert.Null(Registry.CurrentUser.OpenSubKey(RUN).GetValue(Application.ProductName))
+        Assert.Null(Registry.CurrentUser.OpenSubKey(RUN).GetValue(nome))
         Assert.Equal(0, CInt(OPZ_AutoStart))
     End Sub
 

@@ -75,7 +75,7 @@ Partial Class MiniMonitorForm
         Me.Label_Mon_Cycle.ForeColor = System.Drawing.SystemColors.ControlLight
         Me.Label_Mon_Cycle.Location = New System.Drawing.Point(185, 86)
         Me.Label_Mon_Cycle.Name = "Label_Mon_Cycle"
-        Me.Label_Mon_Cycle.Size = New System.Drawing.Size(126, 15)
+        Me.Label_Mon_Cycle.Size = New System.Drawing.Size(126, 16)
         Me.Label_Mon_Cycle.TabIndex = 132
         Me.Label_Mon_Cycle.Text = "0"
         Me.Label_Mon_Cycle.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -100,7 +100,7 @@ Partial Class MiniMonitorForm
         Me.Label_Mon_Speed.ForeColor = System.Drawing.SystemColors.ControlLight
         Me.Label_Mon_Speed.Location = New System.Drawing.Point(185, 102)
         Me.Label_Mon_Speed.Name = "Label_Mon_Speed"
-        Me.Label_Mon_Speed.Size = New System.Drawing.Size(126, 15)
+        Me.Label_Mon_Speed.Size = New System.Drawing.Size(126, 16)
         Me.Label_Mon_Speed.TabIndex = 130
         Me.Label_Mon_Speed.Text = "0,00 B/s"
         Me.Label_Mon_Speed.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -125,7 +125,7 @@ Partial Class MiniMonitorForm
         Me.Label_Mon_Dim_File.ForeColor = System.Drawing.SystemColors.ControlLight
         Me.Label_Mon_Dim_File.Location = New System.Drawing.Point(185, 70)
         Me.Label_Mon_Dim_File.Name = "Label_Mon_Dim_File"
-        Me.Label_Mon_Dim_File.Size = New System.Drawing.Size(126, 15)
+        Me.Label_Mon_Dim_File.Size = New System.Drawing.Size(126, 16)
         Me.Label_Mon_Dim_File.TabIndex = 128
         Me.Label_Mon_Dim_File.Text = "0"
         Me.Label_Mon_Dim_File.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -150,7 +150,7 @@ Partial Class MiniMonitorForm
         Me.Label_Mon_Num_File.ForeColor = System.Drawing.SystemColors.ControlLight
         Me.Label_Mon_Num_File.Location = New System.Drawing.Point(185, 54)
         Me.Label_Mon_Num_File.Name = "Label_Mon_Num_File"
-        Me.Label_Mon_Num_File.Size = New System.Drawing.Size(126, 15)
+        Me.Label_Mon_Num_File.Size = New System.Drawing.Size(126, 16)
         Me.Label_Mon_Num_File.TabIndex = 126
         Me.Label_Mon_Num_File.Text = "0"
         Me.Label_Mon_Num_File.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -175,7 +175,7 @@ Partial Class MiniMonitorForm
         Me.Label_Mon_Time_Passed.ForeColor = System.Drawing.SystemColors.ControlLight
         Me.Label_Mon_Time_Passed.Location = New System.Drawing.Point(185, 38)
         Me.Label_Mon_Time_Passed.Name = "Label_Mon_Time_Passed"
-        Me.Label_Mon_Time_Passed.Size = New System.Drawing.Size(126, 15)
+        Me.Label_Mon_Time_Passed.Size = New System.Drawing.Size(126, 16)
         Me.Label_Mon_Time_Passed.TabIndex = 124
         Me.Label_Mon_Time_Passed.Text = "00.00"
         Me.Label_Mon_Time_Passed.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -200,7 +200,7 @@ Partial Class MiniMonitorForm
         Me.Label_Mon_Next_Start.Font = New System.Drawing.Font("Tahoma", 8.0!)
         Me.Label_Mon_Next_Start.Location = New System.Drawing.Point(240, -25)
         Me.Label_Mon_Next_Start.Name = "Label_Mon_Next_Start"
-        Me.Label_Mon_Next_Start.Size = New System.Drawing.Size(132, 15)
+        Me.Label_Mon_Next_Start.Size = New System.Drawing.Size(132, 16)
         Me.Label_Mon_Next_Start.TabIndex = 122
         Me.Label_Mon_Next_Start.Text = "00.00"
         Me.Label_Mon_Next_Start.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -235,7 +235,7 @@ Partial Class MiniMonitorForm
         Me.Label_Mon_DimFileCurr.ForeColor = System.Drawing.SystemColors.ControlLight
         Me.Label_Mon_DimFileCurr.Location = New System.Drawing.Point(185, 117)
         Me.Label_Mon_DimFileCurr.Name = "Label_Mon_DimFileCurr"
-        Me.Label_Mon_DimFileCurr.Size = New System.Drawing.Size(126, 15)
+        Me.Label_Mon_DimFileCurr.Size = New System.Drawing.Size(126, 16)
         Me.Label_Mon_DimFileCurr.TabIndex = 148
         Me.Label_Mon_DimFileCurr.Text = "0,00 B"
         Me.Label_Mon_DimFileCurr.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -385,7 +385,7 @@ Partial Class MiniMonitorForm
         Me.Label3.ForeColor = System.Drawing.SystemColors.ControlLight
         Me.Label3.Location = New System.Drawing.Point(188, 20)
         Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(123, 15)
+        Me.Label3.Size = New System.Drawing.Size(123, 16)
         Me.Label3.TabIndex = 164
         Me.Label3.Text = "00.00"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleRight
@@ -619,7 +619,7 @@ Partial Class MiniMonitorForm
         Me.Label18.ForeColor = System.Drawing.SystemColors.ControlLight
         Me.Label18.Location = New System.Drawing.Point(182, 166)
         Me.Label18.Name = "Label18"
-        Me.Label18.Size = New System.Drawing.Size(126, 15)
+        Me.Label18.Size = New System.Drawing.Size(126, 16)
         Me.Label18.TabIndex = 170
         Me.Label18.Text = "copia"
         Me.Label18.TextAlign = System.Drawing.ContentAlignment.MiddleLeft

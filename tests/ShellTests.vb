@@ -29,8 +29,11 @@ Public Class ShellTests
         Assert.True(licenza.Visible)
         Assert.False(m.MenuStrip1.Enabled)
 
-        ' The user's Confirm writes mvbt.lic and gives the window back.
+        ' Confirm stays disabled until the box is ticked; the user's Confirm writes mvbt.lic and
+        ' gives the window back.
+        Assert.False(licenza.GO_Button.Enabled)
         licenza.CheckBox1.Checked = True
+        Assert.True(licenza.GO_Button.Enabled)
         licenza.GO_Button.PerformClick()
         Assert.True(File.Exists(Lic_Path))
         Assert.True(m.MenuStrip1.Enabled)

@@ -200,7 +200,7 @@ Partial Class MiniMonitorForm
         Me.Label_Mon_Next_Start.Font = New System.Drawing.Font("Tahoma", 8.0!)
         Me.Label_Mon_Next_Start.Location = New System.Drawing.Point(240, -25)
         Me.Label_Mon_Next_Start.Name = "Label_Mon_Next_Start"
-        Me.Label_Mon_Next_Start.Size = New System.Drawing.Size(132, 16)
+        Me.Label_Mon_Next_Start.Size = New System.Drawing.Size(132, 15)
         Me.Label_Mon_Next_Start.TabIndex = 122
         Me.Label_Mon_Next_Start.Text = "00.00"
         Me.Label_Mon_Next_Start.TextAlign = System.Drawing.ContentAlignment.MiddleRight

@@ -341,7 +341,8 @@ Partial Module Commons
         ' leaves the screen and the taskbar.
         Main.NotifyIcon1.Visible = True
         Main.WindowState = FormWindowState.Minimized
-        Main.ShowInTaskbar = False
+        ' A hidden window has no taskbar button. ShowInTaskbar stays as it is: under Mono setting it
+        ' recreates the window, which then shows again (or hangs while it is being shown).
         Main.Visible = False
         ' The 500 ms is only a requested display time, because Windows applies its own minimum and
         ' maximum and the balloon may stay longer. The title is the assembly's product name.

@@ -701,12 +701,12 @@ Partial Module Commons
                 SEZ_LOG.WRITE(translate(OPZ_Linguaggio, 1))
                 ' Both variation messages are written whether the count, the size or both changed.
                 SEZ_LOG.WRITE(translate(OPZ_Linguaggio, 2))
-                THE_RUNNER()
+                If JOB_Comando_Da_Eseguire = "ESE" Then SEZ_FILE.FILE_EXECUTE(JOB_File_Da_Eseguire) Else THE_RUNNER()
             End If
         Else
             ' Attua la solo copia anche se non vi sono stati cambiamenti, come se NON fosse attivo il comando sniffer
             SEZ_LOG.WRITE(Main.CheckBox_SNIFFER.Text & "->" & Main.CheckBox_SNIFFER.Checked.ToString)
-            THE_RUNNER()
+            If JOB_Comando_Da_Eseguire = "ESE" Then SEZ_FILE.FILE_EXECUTE(JOB_File_Da_Eseguire) Else THE_RUNNER()
         End If
 
         STATUS_Executor_is_working = False

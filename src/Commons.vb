@@ -72,9 +72,9 @@ Partial Module Commons
     Public JOB_Custom_Stringa As String = "0000000000"
     Public JOB_Modalita_Dimensioni As String = "ALL"
     Public JOB_Dimensioni_INF As String = "0"
-    Public JOB_Dimensioni_INF_Unita_di_Misura As String = "1"
+    Public JOB_Dimensioni_INF_Unita_di_Misura As String = "KB"
     Public JOB_Dimensioni_SUP As String = "0"
-    Public JOB_Dimensioni_SUP_Unita_di_Misura As String = "2"
+    Public JOB_Dimensioni_SUP_Unita_di_Misura As String = "MB"
     Public JOB_Comando_Da_Eseguire As String = ""
     Public JOB_File_Da_Eseguire As String = ""
 

@@ -16,13 +16,10 @@ Partial Public Class Main
     Private Sub Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim st As New StackTrace
         SEZ_LOG.SUBROUTINE("{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}")
-        SEZ_LOG.WRITE(My.Application.Info.Title & " " & My.Application.Info.Version.ToString)
-        SEZ_LOG.LINE("━"c, 60, 0)
 
         SEZ_OPZ.LOAD()
         CODE_VALIDATOR()
         JOB_CARICA("")
-        SEZ_TIME.LOAD()
         MONITOR_RESET_VALUE()
         JOB_STARTED_PANEL_ACTIVED(True, True, False, False, True)
         SEZ_LIC.SHOW_LICENCE(OPZ_Linguaggio)
@@ -33,12 +30,15 @@ Partial Public Class Main
     End Sub
 
     ''' <summary>
-    ''' Once the window is on screen: the updates page when "Show updates" is on, and the job when
-    ''' its auto-start is on (SET_START returns only when the job stops).
+    ''' Once the window is on screen: hidden again when "Start in the system tray" is on (the
+    ''' PUT_IN_TRAYBAR of SEZ_OPZ.LOAD ran while it was being shown), the updates page when "Show
+    ''' updates" is on, and the job when its auto-start is on and the licence is accepted (SET_START
+    ''' returns only when the job stops).
     ''' </summary>
     Private Sub Main_Shown(sender As Object, e As EventArgs) Handles Me.Shown
+        If OPZ_AutoTray = 1 Then Hide()
         If OPZ_CheckUpdate = 1 Then SEZ_FOLD.OPEN(My.Settings.Aggiornamenti)
-        If CheckBox_JOB_AUTO.Checked Then SET_START()
+        If CheckBox_JOB_AUTO.Checked And IO.File.Exists(Lic_Path) Then SET_START()
     End Sub
 
     ''' <summary>
@@ -216,11 +216,13 @@ Partial Public Class Main
     End Sub
 
     ''' <summary>
-    ''' Default options (after the question), then applied to the window by LOAD.
+    ''' Default options (after the question), then applied to the window by LOAD; start with the
+    ''' system off removes its registry value.
     ''' </summary>
     Private Sub ResetToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ResetToolStripMenuItem1.Click
         SEZ_OPZ.DEFAULT_VALUE()
         SEZ_OPZ.LOAD()
+        If OPZ_AutoStart = 0 Then REG_EXE_REMOVESTART(Application.ProductName)
     End Sub
 
     Private Sub ApplicaESalvaToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ApplicaESalvaToolStripMenuItem.Click
@@ -286,9 +288,11 @@ Partial Public Class Main
 #Region "EXPANSIONS, LICENCE, ABOUT"
     ''' <summary>
     ''' The main window stays locked while the window is open; its own Closing unlocks it
-    ''' (ALL_PANEL_OnOFF).
+    ''' (ALL_PANEL_OnOFF). A closed window is a new instance at its next opening: its texts are
+    ''' written again.
     ''' </summary>
     Private Sub APRI_FINESTRA(Finestra As Form)
+        TRADUCI_SEZ_POTENZIAMENTI()
         ALL_PANEL_OnOFF(False)
         Finestra.TopMost = True
         Finestra.Show()
@@ -361,8 +365,7 @@ Partial Public Class Main
     ''' Loads a job file ("" = the default job) into the window and names it on ToolStripLabel_JOB.
     ''' </summary>
     Private Sub JOB_CARICA(Percorso As String)
-        SEZ_JOB.LOAD(Percorso)
-        JOB_NOME(Percorso)
+        If SEZ_JOB.LOAD(Percorso) Then JOB_NOME(Percorso)
         JOB_AGGIORNA()
     End Sub
 
@@ -468,7 +471,8 @@ Partial Public Class Main
     End Sub
 
     Private Sub ToolStripButton_SHOW_Click(sender As Object, e As EventArgs) Handles ToolStripButton_SHOW.Click
-        SEZ_FOLD.OPEN(IO.Path.GetDirectoryName(Label_EXE.Text))
+        ' With no program chosen, OPEN reports the empty path.
+        SEZ_FOLD.OPEN(If(Label_EXE.Text = "", "", IO.Path.GetDirectoryName(Label_EXE.Text)))
     End Sub
 #End Region
 
@@ -500,8 +504,13 @@ Partial Public Class Main
         Next
     End Sub
 
+    ''' <summary>
+    ''' SHOW_FILE_LIST's silent check-up leaves the window as for a running job: it is given back
+    ''' as SET_CHECK leaves it.
+    ''' </summary>
     Private Sub ToolStripButton_Show_curr_Click(sender As Object, e As EventArgs) Handles ToolStripButton_Show_curr.Click
         SEZ_FILE.SHOW_FILE_LIST()
+        JOB_STARTED_PANEL_ACTIVED(True, True, False, False, False)
     End Sub
 
     Private Sub Button_START_Click(sender As Object, e As EventArgs) Handles Button_START.Click
@@ -537,18 +546,14 @@ Partial Public Class Main
             Percorso = SaveFileDialog1.FileName
         End If
         JOB_AGGIORNA()
-        SEZ_JOB.SAVE(Percorso)
-        JOB_NOME(Percorso)
+        If SEZ_JOB.SAVE(Percorso) Then JOB_NOME(Percorso)
     End Sub
 
     ''' <summary>
-    ''' DEFAULT_VALUE asks first and refreshes no window. On Yes it sets the folder count to "0" and
-    ''' saves the default job, which is then loaded; on No the count stays "" and the window stays.
+    ''' DEFAULT_VALUE asks first and refreshes no window: on Yes the saved default job is loaded.
     ''' </summary>
     Private Sub ToolStripButton_RESETj_Click(sender As Object, e As EventArgs) Handles ToolStripButton_RESETj.Click
-        JOB_Num_Cartelle_di_Origine = ""
-        SEZ_JOB.DEFAULT_VALUE(True)
-        If JOB_Num_Cartelle_di_Origine = "" Then JOB_AGGIORNA() Else JOB_CARICA("")
+        If SEZ_JOB.DEFAULT_VALUE(True) Then JOB_CARICA("")
     End Sub
 #End Region
 

@@ -2169,9 +2169,9 @@ Partial Class Main
         '
         'GroupBox_LOG
         '
+        Me.GroupBox_LOG.Controls.Add(Me.RegistroListBox)
         Me.GroupBox_LOG.Controls.Add(Me.ToolStrip6)
         Me.GroupBox_LOG.Controls.Add(Me.Panel6)
-        Me.GroupBox_LOG.Controls.Add(Me.RegistroListBox)
         Me.GroupBox_LOG.Location = New System.Drawing.Point(1017, 54)
         Me.GroupBox_LOG.Name = "GroupBox_LOG"
         Me.GroupBox_LOG.Size = New System.Drawing.Size(320, 640)

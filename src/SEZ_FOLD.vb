@@ -1139,6 +1139,7 @@ Public Class SEZ_FOLD
             End Try
             ' Runs only after Clear succeeded; a failed Clear leaves the count unchanged.
             STATUS_N_Cartelle_Origine = 0
+            Main.Label7.Text = MAX_N_Cartelle_Origine - STATUS_N_Cartelle_Origine
             SEZ_LOG.WRITE(msg(OPZ_Linguaggio, 1))
             Return True
         End If

@@ -80,7 +80,7 @@ Public Class SEZ_JOB
         End With
 
         If Verboso Then
-            SEZ_LOG.LINE(ChrW(&H2501), 60, 0)
+            SEZ_LOG.LINE("━"c, 60, 0)
             If name <> "" Then SEZ_LOG.WRITE(name)
             SEZ_LOG.WRITE("<JOB_Num_Cartelle_di_Origine      > :" & JOB_Num_Cartelle_di_Origine)
             For Each Cartella As String In JOB_Cartelle_di_Origine
@@ -103,7 +103,7 @@ Public Class SEZ_JOB
             SEZ_LOG.WRITE("<JOB_Istantaneo                   > :" & JOB_Istantaneo)
             SEZ_LOG.WRITE("<JOB_OverWrite                    > :" & JOB_OverWrite)
             SEZ_LOG.WRITE("<JOB_AutoStart                    > :" & JOB_AutoStart)
-            SEZ_LOG.LINE(ChrW(&H2501), 60, 0)
+            SEZ_LOG.LINE("━"c, 60, 0)
         End If
     End Sub
 
@@ -115,9 +115,10 @@ Public Class SEZ_JOB
     ''' <para>command (COP/MOV/CES/ELI/ESE); program to run;</para>
     ''' <para>timer mode (TMODE/DMODE); date sub-mode (ALL/DATA); time; date; amount of time; its unit (MM/HH/GG);</para>
     ''' <para>sniffer; instant command; overwrite; auto-start (ON/OFF).</para>
-    ''' The callers run SET_VAR first. An empty path means the default job Default_Path_JOB.
+    ''' The callers run SET_VAR first. An empty path means the default job Default_Path_JOB. Returns
+    ''' whether the file was written.
     ''' </summary>
-    Public Shared Sub SAVE(path As String)
+    Public Shared Function SAVE(path As String) As Boolean
         Dim stack As New System.Diagnostics.StackTrace
         Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name.ToString & "}"
         SEZ_LOG.SUBROUTINE(routine)
@@ -163,17 +164,19 @@ Public Class SEZ_JOB
         Catch ex As Exception
             FileClose(210)
             Call Commons.MSGBOX_SHOW_ERROR(ex, routine, Err.Number, True)
-            Return
+            Return False
         End Try
         SEZ_LOG.WRITE(message(OPZ_Linguaggio, 0) & path)
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>
-    ''' Reads a job file written by SAVE and applies it to the window through the section loaders,
-    ''' then SET_VAR makes the JOB_* variables agree with the window. An empty path means the
-    ''' default job, which is created with the defaults when missing.
+    ''' Reads a job file written by SAVE and applies it to the window through the section loaders;
+    ''' the caller's SET_VAR then makes the JOB_* variables agree with the window. An empty path
+    ''' means the default job, which is created with the defaults when missing. Returns whether the
+    ''' whole file was read.
     ''' </summary>
-    Public Shared Sub LOAD(path As String)
+    Public Shared Function LOAD(path As String) As Boolean
         Dim stack As New System.Diagnostics.StackTrace
         Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name.ToString & "}"
         SEZ_LOG.SUBROUTINE(routine & " -> " & path)
@@ -255,20 +258,22 @@ Public Class SEZ_JOB
                 .CheckBox_JOB_AUTO.Checked = (JOB_AutoStart = "ON")
             End With
             STATUS_JOB_is_LOADING = False
-            SET_VAR(False, "")
         Catch ex As Exception
             ' A short or damaged file ends here; what was read before stays applied.
             FileClose(211)
             STATUS_JOB_is_LOADING = False
             Call Commons.MSGBOX_SHOW_ERROR(ex, routine, Err.Number, True)
+            Return False
         End Try
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>
     ''' Puts every JOB_* variable back to its default and saves the default job. When Verboso is True
     ''' the user is asked first. The window is not refreshed here: LOAD("") applies the saved job.
+    ''' Returns whether the job was reset.
     ''' </summary>
-    Public Shared Sub DEFAULT_VALUE(Verboso As Boolean)
+    Public Shared Function DEFAULT_VALUE(Verboso As Boolean) As Boolean
         Dim stack As New System.Diagnostics.StackTrace
         Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name.ToString & "}"
         SEZ_LOG.SUBROUTINE(routine)
@@ -310,7 +315,8 @@ Public Class SEZ_JOB
             JOB_AutoStart = "OFF"
             SAVE("")
         End If
-    End Sub
+        Return risposta = DialogResult.Yes
+    End Function
 
     ''' <summary>
     ''' Counts and sizes the source files now with the scan's own filters (FULL_SCAN, silent) and
@@ -394,7 +400,7 @@ Public Class SEZ_JOB
             ERROR_CHECKING(Main.CheckBox_VERBOSE.Checked)
             If STATUS_JOB_is_STOPPED Then Exit Do
 
-            If JOB_Comando_Da_Eseguire = "ESE" Then SEZ_FILE.FILE_EXECUTE(JOB_File_Da_Eseguire) Else THE_EXECUTOR()
+            THE_EXECUTOR()
 
             STATUS_N_CICLO += 1
             MONITOR_Cycle = Format(STATUS_N_CICLO, "000")

@@ -326,7 +326,9 @@ Public Class SEZ_TIME
                     SEZ_LOG.WRITE(DT02.ToShortDateString & " " & DT02.ToLongTimeString)
                     SEZ_LOG.WRITE(DTNow.ToShortDateString & " " & DTNow.ToLongTimeString)
                 End If
-                If Differenza < 0 Then
+                ' A running job whose own countdown has come down to 0 has reached its date: that is
+                ' not a date in the past.
+                If Differenza < 0 And Not (STATUS_JOB_is_STARTED And STATUS_TIME_CONTO_ALLA_ROVESCIA = 0) Then
                     ' Errore 8 Popup
                     MyErr = 8
                     ' Visualizza MSGBOX

@@ -59,6 +59,7 @@ Public Class JobTests
         f.ComboBox_INF.SelectedIndex = 0 : f.ComboBox_SUP.SelectedIndex = 0
         f.CheckBox_OVERWRITE.Checked = False
         SEZ_JOB.LOAD(jobFile)
+        SEZ_JOB.SET_VAR(False, "") ' as JOB_CARICA does after the load
 
         Assert.Equal(2, f.ListBox_Folders.Items.Count)
         Assert.Equal(a, f.ListBox_Folders.Items(0)) : Assert.Equal(b, f.ListBox_Folders.Items(1))
@@ -140,6 +141,35 @@ Public Class JobTests
         Assert.False(Commons.STATUS_JOB_is_STARTED)
         Assert.Equal("001", f.Label_Mon_Cycle.Text)
         Assert.Equal("MoveBOT", File.ReadAllText(Path.Combine(d, "src", "a.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub Date_mode_runs_its_command_once_at_its_date()
+        Dim f As Main = Window()
+        Dim a As String = NewFolder("src"), d As String = NewFolder("dst")
+        File.WriteAllText(Path.Combine(a, "a.txt"), "MoveBOT")
+        f.ListBox_Folders.Items.Add(a)
+        f.Cartella_Dest_Label.Text = d
+        ' The mode counts whole minutes: the next one is the date.
+        Dim giorno As Date = Now.AddMinutes(1)
+        giorno = giorno.AddSeconds(-giorno.Second)
+        f.RadioButton_DMODE.Checked = True
+        f.Data_RadioButton.Checked = True
+        f.DateTimePicker_DATA.Value = giorno : f.DateTimePicker_ORARIO.Value = giorno
+        f.RegistroListBox.Items.Clear()
+
+        ' A job that never reaches its date is stopped after 90 s.
+        Dim fermo As New Timer With {.Interval = 90000}
+        AddHandler fermo.Tick, Sub() Commons.STATUS_JOB_is_STOPPED = True
+        fermo.Start()
+        SET_START()
+        fermo.Stop()
+
+        Assert.True(Now >= giorno)
+        Assert.Equal("001", f.Label_Mon_Cycle.Text)
+        Assert.Equal("MoveBOT", File.ReadAllText(Path.Combine(d, "src", "a.txt")))
+        Assert.DoesNotContain(f.RegistroListBox.Items.Cast(Of Object), Function(l) l.ToString.Contains("N06E0008"))
+        f.RadioButton_TMODE.Checked = True
     End Sub
 
 End Class

@@ -84,4 +84,24 @@ Public Class SectionTests
         Directory.Delete(Cartella, True)
     End Sub
 
+    <Fact>
+    Public Sub Look_writes_the_file_list_and_leaves_the_window_as_the_check_up_does()
+        Directory.CreateDirectory(Path.Combine(Cartella, "src"))
+        Directory.CreateDirectory(Path.Combine(Cartella, "dst"))
+        File.WriteAllText(Path.Combine(Cartella, "src", "a.txt"), "a")
+        f.ListBox_Folders.Items.Clear()
+        f.ListBox_Folders.Items.Add(Path.Combine(Cartella, "src"))
+        f.Cartella_Dest_Label.Text = Path.Combine(Cartella, "dst")
+        f.CheckBox_VERBOSE.Checked = False
+        f.RadioButton_TMODE.Checked = True
+        SET_CHECK()
+        Assert.True(STATUS_CHECKUP_OK)
+
+        f.ToolStripButton_Show_curr.PerformClick()
+        Assert.Contains(Path.Combine(Cartella, "src", "a.txt"), File.ReadAllText(ListFile_Path))
+        Assert.True(f.Button_START.Enabled)
+        Assert.True(f.GroupBox_FOLDERS.Enabled)
+        Directory.Delete(Cartella, True)
+    End Sub
+
 End Class

@@ -68,6 +68,46 @@ Public Class ShellTests
     End Sub
 
     <Fact>
+    Public Sub Expansions_window_shows_its_text_at_each_opening()
+        For i As Integer = 1 To 2
+            m.AcquistaPotenziamentiToolStripMenuItem.PerformClick()
+            Dim finestra As ImprovementsForm = MoveBOT_2020.My.MyProject.Forms.ImprovementsForm
+            Assert.True(finestra.Visible)
+            Assert.NotEqual("", finestra.Label19.Text)
+            finestra.Close()
+        Next
+        Assert.True(m.MenuStrip1.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub Mini_monitor_hide_hides_the_main_window_and_main_or_the_tray_brings_it_back()
+        ' The window on screen, its licence accepted as the user accepts it.
+        If Not m.Visible Then m.Show()
+        Dim licenza As Licence_Form = MoveBOT_2020.My.MyProject.Forms.Licence_Form
+        If licenza.Visible Then licenza.CheckBox1.Checked = True : licenza.GO_Button.PerformClick()
+
+        m.Button_HIDE.PerformClick()
+        Dim mini As MiniMonitorForm = MoveBOT_2020.My.MyProject.Forms.MiniMonitorForm
+        Assert.True(mini.Visible) : Assert.False(m.Visible)
+        ' Under Mono a window whose handle is made again shows again, without its menus.
+        Dim finestra As IntPtr = m.Handle
+        mini.Button2.PerformClick()
+        Application.DoEvents()
+        Assert.False(mini.Visible) : Assert.False(m.Visible)
+        Assert.Equal(finestra, m.Handle)
+        Assert.True(m.NotifyIcon1.Visible)
+        m.ToolStripMenuItem1.PerformClick()
+        Assert.True(m.Visible)
+
+        m.Button_HIDE.PerformClick()
+        mini = MoveBOT_2020.My.MyProject.Forms.MiniMonitorForm
+        mini.Button1.PerformClick()
+        Application.DoEvents()
+        Assert.False(mini.Visible) : Assert.True(m.Visible)
+        Assert.True(m.MenuStrip1.Visible)
+    End Sub
+
+    <Fact>
     Public Sub Start_with_the_system_writes_and_removes_the_registry_value()
         Const RUN As String = "SOFTWARE\Microsoft\Windows\CurrentVersion\Run"
         ' The value's name is the program's product name (Application.ProductName in its own code).

@@ -244,11 +244,12 @@ Partial Public Class Main
     End Sub
 
     ''' <summary>
-    ''' Deletes the log file; the next line written creates it again.
+    ''' Deletes the log file; the next line written creates it again. A click on the size figure
+    ''' reads the file's size again.
     ''' </summary>
-    Private Sub ToolStripButtonElimina_Click(sender As Object, e As EventArgs) Handles ToolStripButtonElimina.Click
-        If IO.File.Exists(Log_Path) Then Kill(Log_Path)
-        STATUS_LOG_FileLen = 0
+    Private Sub ToolStripButtonElimina_Click(sender As Object, e As EventArgs) Handles ToolStripButtonElimina.Click, Label25.Click
+        If sender Is ToolStripButtonElimina And IO.File.Exists(Log_Path) Then Kill(Log_Path)
+        If IO.File.Exists(Log_Path) Then STATUS_LOG_FileLen = FileLen(Log_Path) Else STATUS_LOG_FileLen = 0
         Label25.Text = BYTE_Converter(STATUS_LOG_FileLen, 2)
     End Sub
 
@@ -359,6 +360,8 @@ Partial Public Class Main
         DateTimePicker_DATA.Enabled = Data_RadioButton.Checked
         SEZ_JOB.SET_VAR(False, "")
         Label_Mon_Next_Start.Text = SEZ_TIME.SHOW_CALCULATION()
+        ' The time converter: the interval of minutes, hours or days as D:HH:MM:SS.
+        Label11.Text = TimeSpan.FromMinutes(NumericUpDown_TEMPO.Value * If(HH_RadioButton.Checked, 60, If(GG_RadioButton.Checked, 1440, 1))).ToString("d\:hh\:mm\:ss")
     End Sub
 
     ''' <summary>
@@ -376,19 +379,19 @@ Partial Public Class Main
     End Sub
 
     ''' <summary>
-    ''' The modes (extensions ALL/COM/CUS, size, command, time) and every value of the sections.
-    ''' InitializeComponent's own values fire these handlers too, before the default instance Main,
-    ''' which the routines use, exists: those calls change nothing. While SEZ_JOB.LOAD fills the
-    ''' window they wait too: JOB_CARICA runs JOB_AGGIORNA once the job is in.
+    ''' The user's clicks on the modes (extensions ALL/CUS, size, command, time) and the time values.
+    ''' The other values reach the job through SET_VAR, which ERROR_CHECKING runs before each run.
+    ''' A value typed or changed with the arrows raises no Click: its ValueChanged updates the next
+    ''' start and the converter. InitializeComponent's values raise it too, before the window has
+    ''' a handle, and so does SEZ_JOB.LOAD: JOB_CARICA runs JOB_AGGIORNA once the job is in.
     ''' </summary>
-    Private Sub Sezioni_Changed(sender As Object, e As EventArgs) Handles RadioButton_ALL_file.CheckedChanged, RadioButton_CUSTOM.CheckedChanged, TextBox_EXTs.TextChanged,
-            RadioButton_ALL_dim.CheckedChanged, RadioButton_SUP.CheckedChanged, RadioButton_INF.CheckedChanged, RadioButton_TRA.CheckedChanged,
-            NumericUpDown_INF.ValueChanged, NumericUpDown_SUP.ValueChanged, ComboBox_INF.SelectedIndexChanged, ComboBox_SUP.SelectedIndexChanged,
-            RadioButton_COPIA.CheckedChanged, RadioButton_TAGLIA.CheckedChanged, RadioButton_CESTINA.CheckedChanged, RadioButton_ELIMINA.CheckedChanged, RadioButton_ESEGUI.CheckedChanged, CheckBox_OVERWRITE.CheckedChanged,
-            RadioButton_TMODE.CheckedChanged, RadioButton_DMODE.CheckedChanged, MM_RadioButton.CheckedChanged, HH_RadioButton.CheckedChanged, GG_RadioButton.CheckedChanged, NumericUpDown_TEMPO.ValueChanged,
-            All_Days_RadioButton.CheckedChanged, Data_RadioButton.CheckedChanged, DateTimePicker_ORARIO.ValueChanged, DateTimePicker_DATA.ValueChanged, CheckBox_Instant_Command.CheckedChanged,
-            CheckBox_SNIFFER.CheckedChanged, CheckBox_JOB_AUTO.CheckedChanged
-        If My.MyProject.Forms.m_Main IsNot Me Or STATUS_JOB_is_LOADING Then Exit Sub
+    Private Sub Sezioni_Changed(sender As Object, e As EventArgs) Handles RadioButton_ALL_file.Click, RadioButton_CUSTOM.Click,
+            RadioButton_ALL_dim.Click, RadioButton_SUP.Click, RadioButton_INF.Click, RadioButton_TRA.Click,
+            RadioButton_COPIA.Click, RadioButton_TAGLIA.Click, RadioButton_CESTINA.Click, RadioButton_ELIMINA.Click, RadioButton_ESEGUI.Click,
+            RadioButton_TMODE.Click, RadioButton_DMODE.Click, MM_RadioButton.Click, HH_RadioButton.Click, GG_RadioButton.Click, NumericUpDown_TEMPO.Click,
+            All_Days_RadioButton.Click, Data_RadioButton.Click, DateTimePicker_ORARIO.Click, DateTimePicker_DATA.Click, CheckBox_JOB_AUTO.Click,
+            NumericUpDown_TEMPO.ValueChanged, DateTimePicker_ORARIO.ValueChanged, DateTimePicker_DATA.ValueChanged
+        If Not IsHandleCreated Or STATUS_JOB_is_LOADING Then Exit Sub
         JOB_AGGIORNA()
     End Sub
 
@@ -396,9 +399,8 @@ Partial Public Class Main
     ''' The common groups: the list in TextBox_EXTs is rebuilt from the checked boxes, also when the
     ''' common mode is chosen.
     ''' </summary>
-    Private Sub Gruppi_Changed(sender As Object, e As EventArgs) Handles RadioButton_COMMON.CheckedChanged, SF_audio.CheckedChanged, SF_video.CheckedChanged, SF_immagini.CheckedChanged,
-            SF_documenti.CheckedChanged, SF_compressi.CheckedChanged, SF_temp.CheckedChanged, SF_backup.CheckedChanged, SF_exe_sys.CheckedChanged, SF_cd_dvd.CheckedChanged, SF_frequenti.CheckedChanged
-        If My.MyProject.Forms.m_Main IsNot Me Or STATUS_JOB_is_LOADING Then Exit Sub
+    Private Sub Gruppi_Changed(sender As Object, e As EventArgs) Handles RadioButton_COMMON.Click, SF_audio.Click, SF_video.Click, SF_immagini.Click,
+            SF_documenti.Click, SF_compressi.Click, SF_temp.Click, SF_backup.Click, SF_exe_sys.Click, SF_cd_dvd.Click, SF_frequenti.Click
         If RadioButton_COMMON.Checked Then SEZ_FILE.EXTS_CUSTOM_SAVE()
         JOB_AGGIORNA()
     End Sub
@@ -422,7 +424,7 @@ Partial Public Class Main
         SEZ_FOLD.OPEN(ListBox_Folders.SelectedItem)
     End Sub
 
-    Private Sub ToolStripButton14_Click(sender As Object, e As EventArgs) Handles ToolStripButton14.Click, Cartella_Dest_Label.DoubleClick
+    Private Sub ToolStripButton14_Click(sender As Object, e As EventArgs) Handles ToolStripButton14.Click, Cartella_Dest_Label.Click
         SEZ_FOLD.OPEN(Cartella_Dest_Label.Text)
     End Sub
 #End Region
@@ -470,6 +472,14 @@ Partial Public Class Main
         SEZ_FILE.FILE_EXECUTE(Label_EXE.Text)
     End Sub
 
+    ''' <summary>
+    ''' "Default": Notepad in the system folder.
+    ''' </summary>
+    Private Sub ToolStripButton_RESET_Click(sender As Object, e As EventArgs) Handles ToolStripButton_RESET.Click
+        Label_EXE.Text = Environment.GetFolderPath(Environment.SpecialFolder.System) & "\notepad.exe"
+        JOB_AGGIORNA()
+    End Sub
+
     Private Sub ToolStripButton_SHOW_Click(sender As Object, e As EventArgs) Handles ToolStripButton_SHOW.Click
         ' With no program chosen, OPEN reports the empty path.
         SEZ_FOLD.OPEN(If(Label_EXE.Text = "", "", IO.Path.GetDirectoryName(Label_EXE.Text)))
@@ -485,8 +495,18 @@ Partial Public Class Main
         If CheckBox_FileList.Checked Then LISTA_FILE()
     End Sub
 
-    Private Sub ToolStripButton_FileList_Click(sender As Object, e As EventArgs) Handles ToolStripButton_FileList.Click
-        LISTA_FILE()
+    ''' <summary>
+    ''' "Verbose check", kept in mvbt.opz by SEZ_OPZ.SAVE.
+    ''' </summary>
+    Private Sub CheckBox_VERBOSE_CheckedChanged(sender As Object, e As EventArgs) Handles CheckBox_VERBOSE.CheckedChanged
+        If CheckBox_VERBOSE.Checked Then OPZ_CheckVerboso = 1 Else OPZ_CheckVerboso = 0
+    End Sub
+
+    ''' <summary>
+    ''' The log bar's "File list", and the check-up's box as soon as it is ticked.
+    ''' </summary>
+    Private Sub ToolStripButton_FileList_Click(sender As Object, e As EventArgs) Handles ToolStripButton_FileList.Click, CheckBox_FileList.Click
+        If sender IsNot CheckBox_FileList Or CheckBox_FileList.Checked Then LISTA_FILE()
     End Sub
 
     ''' <summary>

@@ -1,6 +1,6 @@
 ''' <summary>
-''' The job's sections set through the window's controls (their handlers run SET_VAR), then the
-''' scan and the check-up read the JOB_* variables. Error boxes are off (OPZ_Mostra_MSG = 0).
+''' The job's sections set through the window's controls (a click's handler runs SET_VAR), then
+''' the scan and the check-up read the JOB_* variables. Error boxes are off (OPZ_Mostra_MSG = 0).
 ''' </summary>
 Public Class SectionTests
 
@@ -13,54 +13,76 @@ Public Class SectionTests
         Dim h As IntPtr = f.DateTimePicker_ORARIO.Handle : h = f.DateTimePicker_DATA.Handle
     End Sub
 
+    ' A click on a check box, as the user's: it ticks or unticks the box, then raises Click.
+    Private Shared Sub Clic(Casella As CheckBox)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Casella, {EventArgs.Empty})
+    End Sub
+
+    ' The values without a handler reach the job through SET_VAR, as ERROR_CHECKING runs it.
     Private Function Scansiona() As String
+        SEZ_JOB.SET_VAR(False, "")
         SEZ_FILE.FULL_SCAN(False, True)
         Return String.Join(",", STATUS_File_Origine.Select(Function(p) Path.GetFileName(p)).OrderBy(Function(p) p))
     End Function
 
     <Fact>
-    Public Sub Extension_and_size_modes_change_which_files_the_scan_picks()
+    Public Sub Section_clicks_change_the_job_and_which_files_the_scan_picks()
         Directory.CreateDirectory(Cartella)
         File.WriteAllBytes(Path.Combine(Cartella, "a.txt"), New Byte(99) {})
         File.WriteAllBytes(Path.Combine(Cartella, "b.mp3"), New Byte(2999) {})
         File.WriteAllBytes(Path.Combine(Cartella, "c.txt"), New Byte(599) {})
         f.ListBox_Folders.Items.Clear()
         f.ListBox_Folders.Items.Add(Cartella)
-        f.RadioButton_ALL_dim.Checked = True
-        f.RadioButton_COMMON.Checked = True
-        f.RadioButton_ALL_file.Checked = True
+        f.RadioButton_ALL_dim.PerformClick()
+        f.RadioButton_ALL_file.PerformClick()
         Assert.Equal("a.txt,b.mp3,c.txt", Scansiona())
 
-        ' Common groups: documents only.
-        f.RadioButton_COMMON.Checked = True
-        f.SF_documenti.Checked = True
+        ' Common groups: a click on documents only.
+        f.RadioButton_COMMON.PerformClick()
+        f.SF_documenti.Checked = False
+        Clic(f.SF_documenti)
         Assert.False(f.Panel2.Enabled)
         Assert.Equal("a.txt,c.txt", Scansiona())
 
         ' Custom list, saved to ep_movebot.cfg, cleared and loaded back.
-        f.RadioButton_CUSTOM.Checked = True
+        f.RadioButton_CUSTOM.PerformClick()
         f.TextBox_EXTs.Text = "mp3"
         f.ToolStripButton_save_EXT.PerformClick()
         f.ToolStripButton_clean_EXT.PerformClick()
-        Assert.Equal("", JOB_Estensioni_Personalizzate)
+        Assert.Equal("", f.TextBox_EXTs.Text)
         f.ToolStripButton_load_EXT.PerformClick()
         Assert.Equal("b.mp3", Scansiona())
 
         ' Sizes, all extensions: at least 1 KB, at most 1 KB, between 200 bytes and 1 KB.
-        f.RadioButton_ALL_file.Checked = True
+        f.RadioButton_ALL_file.PerformClick()
         f.NumericUpDown_SUP.Value = 1 : f.ComboBox_SUP.SelectedIndex = 1
         f.NumericUpDown_INF.Value = 1 : f.ComboBox_INF.SelectedIndex = 1
-        f.RadioButton_SUP.Checked = True
+        f.RadioButton_SUP.PerformClick()
         Assert.False(f.NumericUpDown_INF.Enabled)
         Assert.Equal("b.mp3", Scansiona())
-        f.RadioButton_INF.Checked = True
+        f.RadioButton_INF.PerformClick()
         Assert.Equal("a.txt,c.txt", Scansiona())
         f.NumericUpDown_INF.Value = 200 : f.ComboBox_INF.SelectedIndex = 0
-        f.RadioButton_TRA.Checked = True
+        f.RadioButton_TRA.PerformClick()
         Assert.Equal("c.txt", Scansiona())
-        f.RadioButton_ALL_dim.Checked = True
+        f.RadioButton_ALL_dim.PerformClick()
         Assert.Equal("a.txt,b.mp3,c.txt", Scansiona())
         Directory.Delete(Cartella, True)
+
+        ' The command: a click changes the job; "Default" sets Notepad in the system folder.
+        f.RadioButton_ESEGUI.PerformClick()
+        Assert.Equal("ESE", JOB_Comando_Da_Eseguire)
+        f.ToolStripButton_RESET.PerformClick()
+        Assert.Equal(Environment.GetFolderPath(Environment.SpecialFolder.System) & "\notepad.exe", f.Label_EXE.Text)
+        Assert.Equal(f.Label_EXE.Text, JOB_File_Da_Eseguire)
+        f.RadioButton_COPIA.PerformClick()
+        Assert.Equal("COP", JOB_Comando_Da_Eseguire)
+
+        ' The time converter shows the interval as D:HH:MM:SS.
+        f.RadioButton_TMODE.PerformClick()
+        f.NumericUpDown_TEMPO.Value = 2
+        f.HH_RadioButton.PerformClick()
+        Assert.Equal("0:02:00:00", f.Label11.Text)
     End Sub
 
     <Fact>

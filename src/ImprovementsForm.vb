@@ -4,10 +4,6 @@
 ''' </summary>
 Public Class ImprovementsForm
 
-    Private Sub ImprovementsForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Text = Main.AcquistaPotenziamentiToolStripMenuItem.Text
-    End Sub
-
     Private Sub ImprovementsForm_Closing(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         TopMost = False
         ALL_PANEL_OnOFF(True)

@@ -381,18 +381,22 @@ Partial Public Class Main
     ''' <summary>
     ''' The user's clicks on the modes (extensions ALL/CUS, size, command, time) and the time values.
     ''' The other values reach the job through SET_VAR, which ERROR_CHECKING runs before each run.
-    ''' A value typed or changed with the arrows raises no Click: its ValueChanged updates the next
-    ''' start and the converter. InitializeComponent's values raise it too, before the window has
-    ''' a handle, and so does SEZ_JOB.LOAD: JOB_CARICA runs JOB_AGGIORNA once the job is in.
     ''' </summary>
     Private Sub Sezioni_Changed(sender As Object, e As EventArgs) Handles RadioButton_ALL_file.Click, RadioButton_CUSTOM.Click,
             RadioButton_ALL_dim.Click, RadioButton_SUP.Click, RadioButton_INF.Click, RadioButton_TRA.Click,
             RadioButton_COPIA.Click, RadioButton_TAGLIA.Click, RadioButton_CESTINA.Click, RadioButton_ELIMINA.Click, RadioButton_ESEGUI.Click,
             RadioButton_TMODE.Click, RadioButton_DMODE.Click, MM_RadioButton.Click, HH_RadioButton.Click, GG_RadioButton.Click, NumericUpDown_TEMPO.Click,
-            All_Days_RadioButton.Click, Data_RadioButton.Click, DateTimePicker_ORARIO.Click, DateTimePicker_DATA.Click, CheckBox_JOB_AUTO.Click,
-            NumericUpDown_TEMPO.ValueChanged, DateTimePicker_ORARIO.ValueChanged, DateTimePicker_DATA.ValueChanged
-        If Not IsHandleCreated Or STATUS_JOB_is_LOADING Then Exit Sub
+            All_Days_RadioButton.Click, Data_RadioButton.Click, DateTimePicker_ORARIO.Click, DateTimePicker_DATA.Click, CheckBox_JOB_AUTO.Click
         JOB_AGGIORNA()
+    End Sub
+
+    ''' <summary>
+    ''' A time value typed or changed with the arrows raises no Click: this updates the next start
+    ''' and the converter. InitializeComponent's values raise it too, before the window has a
+    ''' handle, and so does SEZ_JOB.LOAD: JOB_CARICA runs JOB_AGGIORNA once the job is in.
+    ''' </summary>
+    Private Sub Tempi_Changed(sender As Object, e As EventArgs) Handles NumericUpDown_TEMPO.ValueChanged, DateTimePicker_ORARIO.ValueChanged, DateTimePicker_DATA.ValueChanged
+        If IsHandleCreated And Not STATUS_JOB_is_LOADING Then JOB_AGGIORNA()
     End Sub
 
     ''' <summary>
@@ -432,26 +436,24 @@ Partial Public Class Main
 #Region "EXTENSIONS: THE CUSTOM LIST"
     Private Sub ToolStripButton_load_EXT_Click(sender As Object, e As EventArgs) Handles ToolStripButton_load_EXT.Click
         Dim st As New StackTrace
-        Dim n As Integer = FreeFile()
         Try
-            FileOpen(n, Est_Pers_Path, OpenMode.Input)
-            TextBox_EXTs.Text = LineInput(n)
+            FileOpen(160, Est_Pers_Path, OpenMode.Input)
+            TextBox_EXTs.Text = LineInput(160)
         Catch ex As Exception
             MSGBOX_SHOW_ERROR(ex, "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}", Err.Number, True)
         End Try
-        FileClose(n)
+        FileClose(160)
     End Sub
 
     Private Sub ToolStripButton_save_EXT_Click(sender As Object, e As EventArgs) Handles ToolStripButton_save_EXT.Click
         Dim st As New StackTrace
-        Dim n As Integer = FreeFile()
         Try
-            FileOpen(n, Est_Pers_Path, OpenMode.Output)
-            PrintLine(n, TextBox_EXTs.Text)
+            FileOpen(160, Est_Pers_Path, OpenMode.Output)
+            PrintLine(160, TextBox_EXTs.Text)
         Catch ex As Exception
             MSGBOX_SHOW_ERROR(ex, "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}", Err.Number, True)
         End Try
-        FileClose(n)
+        FileClose(160)
     End Sub
 
     Private Sub ToolStripButton_clean_EXT_Click(sender As Object, e As EventArgs) Handles ToolStripButton_clean_EXT.Click

@@ -4,13 +4,11 @@ Public Class SEZ_JOB
     ''' CAMBIO DI VARIABILI: copies the window into the JOB_* variables. The source folders keep the
     ''' order of ListBox_Folders and the array holds exactly its items, as ERROR_CHECKING needs. Size
     ''' units are stored as the combo box index, the codes SCANNING reads. With Verboso the values are
-    ''' written to the log, under name when one is given. While LOAD applies a job the window is
-    ''' half old, half new, so a call from a control's handler changes nothing then.
+    ''' written to the log, under name when one is given.
     ''' </summary>
     Public Shared Sub SET_VAR(Verboso As Boolean, name As String)
         Dim stack As New System.Diagnostics.StackTrace
         Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name.ToString & "}"
-        If STATUS_JOB_is_LOADING Then Exit Sub
         If Verboso Then SEZ_LOG.SUBROUTINE(routine)
 
         With Main

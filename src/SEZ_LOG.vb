@@ -18,10 +18,9 @@ Module SEZ_LOG
         Main.RegistroListBox.TopIndex = Main.RegistroListBox.Items.Count - 1
         Global_Rows_Counter += 1
 
-        Dim n As Integer = FreeFile()
-        FileOpen(n, Log_Path, OpenMode.Append)
-        PrintLine(n, Format(Now, "yyyy-MM-dd HH:mm:ss") & " " & Testo)
-        FileClose(n)
+        FileOpen(170, Log_Path, OpenMode.Append)
+        PrintLine(170, Testo)
+        FileClose(170)
         STATUS_LOG_FileLen = FileLen(Log_Path)
         If STATUS_LOG_FileLen > MaxMBLog And OPZ_Log_AutoKill = 1 Then
             Kill(Log_Path)

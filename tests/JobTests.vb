@@ -27,6 +27,15 @@ Public Class JobTests
         Return f
     End Function
 
+    ' One source holding a.txt and a destination in the window; returns the destination.
+    Private Shared Function Copia(f As Main) As String
+        Dim a As String = NewFolder("src"), d As String = NewFolder("dst")
+        File.WriteAllText(Path.Combine(a, "a.txt"), "MoveBOT")
+        f.ListBox_Folders.Items.Add(a)
+        f.Cartella_Dest_Label.Text = d
+        Return d
+    End Function
+
     <Fact>
     Public Sub Job_file_saved_and_loaded_gives_back_every_section()
         Dim f As Main = Window()
@@ -121,10 +130,7 @@ Public Class JobTests
     <Fact>
     Public Sub Start_runs_an_instant_copy_cycle_until_stopped()
         Dim f As Main = Window()
-        Dim a As String = NewFolder("src"), d As String = NewFolder("dst")
-        File.WriteAllText(Path.Combine(a, "a.txt"), "MoveBOT")
-        f.ListBox_Folders.Items.Add(a)
-        f.Cartella_Dest_Label.Text = d
+        Dim d As String = Copia(f)
         f.CheckBox_Instant_Command.Checked = True
         f.NumericUpDown_TEMPO.Value = 1
 
@@ -146,10 +152,7 @@ Public Class JobTests
     <Fact>
     Public Sub Date_mode_runs_its_command_once_at_its_date()
         Dim f As Main = Window()
-        Dim a As String = NewFolder("src"), d As String = NewFolder("dst")
-        File.WriteAllText(Path.Combine(a, "a.txt"), "MoveBOT")
-        f.ListBox_Folders.Items.Add(a)
-        f.Cartella_Dest_Label.Text = d
+        Dim d As String = Copia(f)
         ' The mode counts whole minutes: the next one is the date.
         Dim giorno As Date = Now.AddMinutes(1)
         giorno = giorno.AddSeconds(-giorno.Second)

@@ -324,7 +324,8 @@ Partial Module Commons
             TIME_SLEEP(2000)
             MSGBOX_SHOW_INFO(SSS(OPZ_Linguaggio, 2), vbOKOnly)
             ' Restart ends this instance and starts a new one, which reloads the default options
-            ' and job.
+            ' and job. The tray icon goes first, as on exit.
+            Main.NotifyIcon1.Dispose()
             Application.Restart()
         Else
             MSGBOX_SHOW_INFO(SSS(OPZ_Linguaggio, 3), vbOKOnly)

@@ -32,13 +32,14 @@ Partial Public Class Main
     ''' <summary>
     ''' Once the window is on screen: hidden again when "Start in the system tray" is on (the
     ''' PUT_IN_TRAYBAR of SEZ_OPZ.LOAD ran while it was being shown), the updates page when "Show
-    ''' updates" is on, and the job when its auto-start is on and the licence is accepted (SET_START
-    ''' returns only when the job stops).
+    ''' updates" is on, and the job when its auto-start is on and the licence is accepted. SET_START
+    ''' returns only when the job stops, so it runs once this handler has returned: Mono raises Shown
+    ''' again at each later show while the handler runs.
     ''' </summary>
     Private Sub Main_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         If OPZ_AutoTray = 1 Then Hide()
         If OPZ_CheckUpdate = 1 Then SEZ_FOLD.OPEN(My.Settings.Aggiornamenti)
-        If CheckBox_JOB_AUTO.Checked And IO.File.Exists(Lic_Path) Then SET_START()
+        If CheckBox_JOB_AUTO.Checked And IO.File.Exists(Lic_Path) Then BeginInvoke(New MethodInvoker(AddressOf SET_START))
     End Sub
 
     ''' <summary>
@@ -60,7 +61,7 @@ Partial Public Class Main
 
 #Region "TIMERS"
     ''' <summary>
-    ''' The status strip, and the monitor's figures while a job runs.
+    ''' The status strip, and the monitor's figures while a job runs and once more when it has ended.
     ''' </summary>
     Private Sub Monitor_Status_Timer_Tick(sender As Object, e As EventArgs) Handles Monitor_Status_Timer.Tick
         Label_DOWN_Orologio.Text = Now.ToString
@@ -72,12 +73,14 @@ Partial Public Class Main
         End If
         FileN_Laberl.Text = MONITOR_Num_File
 
-        If STATUS_JOB_is_STARTED Then
+        Static Job_Avviato As Boolean
+        If STATUS_JOB_is_STARTED Or Job_Avviato Then
             Label_Mon_Num_File.Text = MONITOR_Num_File
             Label_Mon_Dim_File.Text = MONITOR_Dim_File
             Label_Mon_DimFileCurr.Text = BYTE_Converter(STATUS_DIMFILE_CURR, 2)
             Label_Mon_Cycle.Text = MONITOR_Cycle
         End If
+        Job_Avviato = STATUS_JOB_is_STARTED
     End Sub
 
     ''' <summary>
@@ -220,7 +223,7 @@ Partial Public Class Main
     ''' system off removes its registry value.
     ''' </summary>
     Private Sub ResetToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ResetToolStripMenuItem1.Click
-        SEZ_OPZ.DEFAULT_VALUE()
+        If Not SEZ_OPZ.DEFAULT_VALUE() Then Return
         SEZ_OPZ.LOAD()
         If OPZ_AutoStart = 0 Then REG_EXE_REMOVESTART(Application.ProductName)
     End Sub

@@ -1012,7 +1012,7 @@ Public Class SEZ_FILE
     End Function
     ''' <summary>
     ''' Copies and reports progress as FILE_COPY does, then deletes File_Origine. An exception raised
-    ''' before Kill leaves the source in place.
+    ''' before Kill, or an existing destination kept, leaves the source in place.
     ''' </summary>
     Public Shared Function FILE_CUT(File_Origine As String, File_Destinazione As String, Optional Sovrascrivi_Destinazione As Boolean = False, Optional Lingua As Byte = 1, Optional Modalita_Errore As Boolean = False) As Long
         Dim Current_Routine As New Diagnostics.StackTrace
@@ -1111,9 +1111,6 @@ Public Class SEZ_FILE
                 D_e_s_t_i_n_a_z_i_o_n_e = FileLen(File_Destinazione)
                 Application.DoEvents()
                 Main.GroupBox_DASH.Enabled = True
-                ' The source is deleted on both branches, including when an existing destination
-                ' was kept without overwriting.
-                Kill(File_Origine)
                 Return D_e_s_t_i_n_a_z_i_o_n_e
             End If
         Catch ex As Exception

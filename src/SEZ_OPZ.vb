@@ -331,9 +331,9 @@ Public Class SEZ_OPZ
     ''' <summary>
     ''' Resets every option to its default and saves the file. When Verboso is True the user is
     ''' asked first; with False no question is shown and the reset always happens. Menus and colours
-    ''' are not refreshed here, so CREATE follows it with LOAD.
+    ''' are not refreshed here, so CREATE follows it with LOAD. Returns whether the options were reset.
     ''' </summary>
-    Public Shared Sub DEFAULT_VALUE(Optional Verboso As Boolean = True)
+    Public Shared Function DEFAULT_VALUE(Optional Verboso As Boolean = True) As Boolean
         Dim stack As New System.Diagnostics.StackTrace
         Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name.ToString & "}"
         SEZ_LOG.SUBROUTINE(routine)
@@ -377,8 +377,8 @@ Public Class SEZ_OPZ
             ' when the question was skipped.
             Call SAVE()
         End If
-
-    End Sub
+        Return risposta = DialogResult.Yes
+    End Function
     ''' <summary>
     ''' Create the file OPZ_Path containing all the program options with the most immediate expectations, then loads it.
     ''' </summary>

@@ -165,11 +165,17 @@ Public Class JobTests
         Dim fermo As New Timer With {.Interval = 90000}
         AddHandler fermo.Tick, Sub() Commons.STATUS_JOB_is_STOPPED = True
         fermo.Start()
+        f.Monitor_Status_Timer.Start()
         SET_START()
         fermo.Stop()
 
         Assert.True(Now >= giorno)
         Assert.Equal("001", f.Label_Mon_Cycle.Text)
+        ' The monitor's final figures at its next tick, and the overall bar after the last file.
+        Dim tick As Date = Now.AddSeconds(1.5)
+        Do While Now < tick : Application.DoEvents() : Loop
+        Assert.Equal("1/1", f.Label_Mon_Num_File.Text)
+        Assert.Equal(100, f.ProgressBar2.Value)
         Assert.Equal("MoveBOT", File.ReadAllText(Path.Combine(d, "src", "a.txt")))
         Assert.DoesNotContain(f.RegistroListBox.Items.Cast(Of Object), Function(l) l.ToString.Contains("N06E0008"))
         f.RadioButton_TMODE.Checked = True

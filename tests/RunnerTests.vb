@@ -52,12 +52,16 @@ Public Class RunnerTests
         Next
     End Sub
 
-    <Fact>
-    Public Sub Copy_keeps_an_existing_destination_when_overwrite_is_off()
+    ' Copy and Move skip a file whose destination exists: both the kept destination and the source stay.
+    <Theory>
+    <InlineData("COP")>
+    <InlineData("MOV")>
+    Public Sub An_existing_destination_and_its_source_stay_when_overwrite_is_off(Comando As String)
         Directory.CreateDirectory(Path.GetDirectoryName(Dest(Files(0))))
         File.WriteAllText(Dest(Files(0)), "old")
-        Run("COP", 0)
+        Run(Comando, 0)
         Assert.Equal("old", File.ReadAllText(Dest(Files(0))))
+        Assert.Equal("alpha", File.ReadAllText(Path.Combine(Src, Files(0))))
         Assert.Equal("gamma", File.ReadAllText(Dest(Files(2))))
     End Sub
 

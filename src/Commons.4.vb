@@ -98,7 +98,8 @@ Partial Module Commons
                 MONITOR_Num_File = I.ToString & "/" & STATUS_N_File_Origine.ToString
                 STATUS_Byte_Elab_TOTALI = File_di_DEST_Size
                 PROGRESS_BAR_T_DIM_CORRENTE = File_di_DEST_Size
-                Progresso_Totale(PROGRESS_BAR_T_DIM_CORRENTE, PROGRESS_BAR_T_DIM_TOTALE)
+                ' The overall bar after each file: the sources' bytes handled so far, kept files included.
+                Progresso_Totale(File_di_ORIGINE_Size, PROGRESS_BAR_T_DIM_TOTALE)
                 ' Lets the form handle clicks between files, so a Stop click that sets
                 ' STATUS_JOB_is_STOPPED is seen at the top of the next iteration, never in the
                 ' middle of a file.

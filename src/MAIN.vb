@@ -219,7 +219,7 @@ Partial Public Class Main
     End Sub
 
     ''' <summary>
-    ''' Default options (after the question), then applied to the window by LOAD; start with the
+    ''' Default options on Yes to the question, then applied to the window by LOAD; start with the
     ''' system off removes its registry value.
     ''' </summary>
     Private Sub ResetToolStripMenuItem1_Click(sender As Object, e As EventArgs) Handles ResetToolStripMenuItem1.Click

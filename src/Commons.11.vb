@@ -265,8 +265,8 @@ Partial Module Commons
         TR_TEXT(2, i) = "Fichiers vidéo"
         TR_TEXT(3, i) = "VideoDateien"
         TR_TEXT(4, i) = "Archivos de vídeo"
-        TR_TEXT(5, i) = "Archivos de vídeo"
-        TR_TEXT(6, i) = "Аудио файлы"
+        TR_TEXT(5, i) = "Arquivos de vídeo"
+        TR_TEXT(6, i) = "Видеофайлы"
         Main.SF_video.Text = TR_TEXT(OPZ_Linguaggio, i)
 
         Main.ToolTip_ALL.SetToolTip(Main.SF_video, Left(Estensioni_F_VIDEO, 1 + Len(Estensioni_F_VIDEO) / 4) & "[...]")
@@ -314,7 +314,7 @@ Partial Module Commons
         TR_TEXT(3, i) = "Komprimierten Archiven"
         TR_TEXT(4, i) = "Archivos comprimidos"
         TR_TEXT(5, i) = "Arquivos compactados"
-        TR_TEXT(6, i) = "Документы"
+        TR_TEXT(6, i) = "Сжатые архивы"
         Main.SF_compressi.Text = TR_TEXT(OPZ_Linguaggio, i)
 
         Main.ToolTip_ALL.SetToolTip(Main.SF_compressi, Left(Estensioni_F_COMPRESSI, 1 + Len(Estensioni_F_COMPRESSI) / 4) & "[...]")

@@ -562,9 +562,10 @@ Partial Module Commons
                         JOB_STARTED_PANEL_ACTIVED(True, True, False, False, True)
                         Exit Sub
                     End If
-                    ' This matches when the source folder text appears anywhere in the file path,
-                    ' not only at its start.
-                    If InStr(i, k) <> 0 Then
+                    ' This matches when the source folder text, closed by a directory separator,
+                    ' appears anywhere in the file path, not only at its start; "C:\Data2\a.txt"
+                    ' does not match "C:\Data".
+                    If InStr(i, k.TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar) <> 0 Then
                         Dim source_path As Integer
                         ' A 3-character folder is a drive root. For example, with i =
                         ' "C:\Data\a.txt" and destination "E:\Out", the result is
@@ -587,11 +588,10 @@ Partial Module Commons
                         If Not Directory.Exists(Path.GetDirectoryName(STATUS_File_Destinazione(dest_ID))) Then
                             Directory.CreateDirectory(path:=Path.GetDirectoryName(STATUS_File_Destinazione(dest_ID)))
                             SEZ_LOG.WRITE(translate(OPZ_Linguaggio, 0) & ": " & Path.GetDirectoryName(STATUS_File_Destinazione(dest_ID)))
-                            ' Exit For happens only after a folder is created. If the folder
-                            ' already exists, a later matching source folder can still overwrite
-                            ' this entry.
-                            Exit For
                         End If
+                        ' The first matching source folder decides, whether or not the folder
+                        ' already exists from a previous run.
+                        Exit For
                     End If
                     Application.DoEvents()
                 Next

@@ -74,7 +74,8 @@ Partial Module Commons
                     WRITE("Stop the subroutine > " & DOVE_SONO)
                     JOB_STARTED_PANEL_ACTIVED(True, True, False, False, True)
                     ' A stop returns 99999 instead of the file count and re-enables the panels and
-                    ' the Start and Check buttons.
+                    ' the Start and Check buttons; the speed measurement stops as at the end.
+                    SPEED_CALCULATION_STOP()
                     Return 99999
                 End If
 

@@ -281,7 +281,7 @@ Partial Module Commons
             LINE("━"c, 60, 0)
         End If
         totale_Errori += erro
-        STATUS_ERROR_SUM += totale_Errori
+        STATUS_ERROR_SUM += erro
         ' Each test appends an 8-character block "N" + two-digit test number + "E" + four-digit
         ' error count. Test 01 with 3 errors gives "N01E0003", and all seven tests give a
         ' 56-character summary. A count above 9999 widens its block and breaks the fixed width.
@@ -315,7 +315,7 @@ Partial Module Commons
             LINE("━"c, 60, 0)
         End If
         totale_Errori += erro
-        STATUS_ERROR_SUM += totale_Errori
+        STATUS_ERROR_SUM += erro
         sintesi &= "N" & Format(sequenza_errore, "00") & "E" & Format(erro, "0000")
         sequenza_errore = sequenza_errore + 1
         Progresso_Parziale(1, 1)
@@ -340,7 +340,7 @@ Partial Module Commons
             LINE("━"c, 60, 0)
         End If
         totale_Errori += erro
-        STATUS_ERROR_SUM += totale_Errori
+        STATUS_ERROR_SUM += erro
         sintesi &= "N" & Format(sequenza_errore, "00") & "E" & Format(erro, "0000")
         sequenza_errore = sequenza_errore + 1
         Progresso_Parziale(1, 1)
@@ -365,7 +365,7 @@ Partial Module Commons
             LINE("━"c, 60, 0)
         End If
         totale_Errori += erro
-        STATUS_ERROR_SUM += totale_Errori
+        STATUS_ERROR_SUM += erro
         sintesi &= "N" & Format(sequenza_errore, "00") & "E" & Format(erro, "0000")
         sequenza_errore = sequenza_errore + 1
         Progresso_Parziale(1, 1)
@@ -390,7 +390,7 @@ Partial Module Commons
             LINE("━"c, 60, 0)
         End If
         totale_Errori += erro
-        STATUS_ERROR_SUM += totale_Errori
+        STATUS_ERROR_SUM += erro
         sintesi &= "N" & Format(sequenza_errore, "00") & "E" & Format(erro, "0000")
         sequenza_errore = sequenza_errore + 1
         Progresso_Parziale(1, 1)
@@ -415,7 +415,7 @@ Partial Module Commons
             LINE("━"c, 60, 0)
         End If
         totale_Errori += erro
-        STATUS_ERROR_SUM += totale_Errori
+        STATUS_ERROR_SUM += erro
         sintesi &= "N" & Format(sequenza_errore, "00") & "E" & Format(erro, "0000")
         sequenza_errore = sequenza_errore + 1
         Progresso_Parziale(1, 1)
@@ -440,7 +440,7 @@ Partial Module Commons
             LINE("━"c, 60, 0)
         End If
         totale_Errori += erro
-        STATUS_ERROR_SUM += totale_Errori
+        STATUS_ERROR_SUM += erro
         sintesi &= "N" & Format(sequenza_errore, "00") & "E" & Format(erro, "0000")
         sequenza_errore = sequenza_errore + 1
         Progresso_Parziale(1, 1)
@@ -520,7 +520,7 @@ Partial Module Commons
                 STR = Format(N_Byte / 1048576, FORMATTER) & " MB"
             Case 1073741823 To 1099511627775   ' (*) Gigabyte - (**) Terabyte   
                 STR = Format(N_Byte / 1073741824, FORMATTER) & " GB"
-            Case Is > 1099511627776        ' (*) Terabyte - (**) Petabyte   + 
+            Case Is >= 1099511627776       ' (*) Terabyte - (**) Petabyte   + 
                 STR = Format(N_Byte / 1099511627776, FORMATTER) & " TB"
             Case Else
                 STR = Format(N_Byte / 1048576, FORMATTER) & " MB"

@@ -117,6 +117,7 @@ Partial Module Commons
                                 Testo, My.Application.Info.Title, MessageBoxButtons.OK, MessageBoxIcon.Error)
                 If Verboso Then
                     SEZ_LOG.WRITE(FN)
+                    SEZ_LOG.WRITE(Testo)
                 End If
             Else
                 MessageBox.Show(FN & vbCrLf & vbCrLf &
@@ -316,7 +317,7 @@ Partial Module Commons
         STRING_02(5, ID) = "Principal"
         STRING_02(6, ID) = "Главное"
         MiniMonitorForm.Button1.Text = STRING_02(OPZ_Linguaggio, 2)
-        Main.ContextMenuStrip1.Items(0).Text = STRING_01(OPZ_Linguaggio, 0)
+        Main.ContextMenuStrip1.Items(0).Text = STRING_02(OPZ_Linguaggio, 2)
     End Sub
 
     Public Sub TRADUCI_SEZ_POTENZIAMENTI()

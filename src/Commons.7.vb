@@ -633,9 +633,9 @@ Partial Module Commons
         T(1, I) = "Espansioni"
         T(2, I) = "Expansions"
         T(3, I) = "Erweiterungen"
-        T(4, I) = "Actualizaciones"
+        T(4, I) = "Expansiones"
         T(5, I) = "Expansões"
-        T(6, I) = "Обновления"
+        T(6, I) = "Расширения"
         Main.PowerMoveBOTToolStripMenuItem.Text = T(OPZ_Linguaggio, I)
 
 
@@ -756,7 +756,7 @@ Partial Module Commons
         T(3, I) = "Ungefähr..."
         T(4, I) = "Acerca de..."
         T(5, I) = "Cerca de..."
-        T(6, I) = "Веб-сайтов..."
+        T(6, I) = "О программе..."
         Main.AboutToolStripMenuItem.Text = T(OPZ_Linguaggio, I)
         '---------------------------------------------------------------------------
 

@@ -32,7 +32,7 @@ Partial Module Commons
         TOOL(0, INDICE) = "In this section the main parameters of the program are monitored."
         TOOL(1, INDICE) = "In questa sezione vengono monitorati i principali parametri del programma."
         TOOL(2, INDICE) = "Dans cette section, les principaux paramètres du programme sont surveillés."
-        TOOL(3, INDICE) = "Der Befehl wird nur ausgeführt, wenn sich die Anzahl der Dateien oder deren Größe ändert."
+        TOOL(3, INDICE) = "In diesem Abschnitt werden die wichtigsten Parameter des Programms überwacht."
         TOOL(4, INDICE) = "En esta sección se monitorean los parámetros principales del programa."
         TOOL(5, INDICE) = "Nesta seção, os principais parâmetros do programa são monitorados."
         TOOL(6, INDICE) = "В этом разделе отслеживаются основные параметры программы."

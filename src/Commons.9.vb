@@ -187,7 +187,7 @@ Partial Module Commons
         desc(3, descr_conta) = "Starten Sie das Programm oder öffnen Sie die Datei."
         desc(4, descr_conta) = "Inicie el programa o abra el archivo."
         desc(5, descr_conta) = "Inicie o programa ou abra o arquivo."
-        desc(6, descr_conta) = "Inicie el programa o abra el archivo."
+        desc(6, descr_conta) = "Запустите программу или откройте файл."
         Main.ToolStripButton_TRY.ToolTipText = desc(OPZ_Linguaggio, descr_conta)
         '-----------------------------------
         'CASELLA COMANDI: BOTTONE VISUALIZZA PERCORSO

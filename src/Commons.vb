@@ -223,6 +223,7 @@ Partial Module Commons
                 ' A value with the same name is overwritten, so calling this again just updates
                 ' the path.
                 .SetValue(ApplicationName, ApplicationPath)
+                .Close()
             End With
         Catch ex As Exception
             Dim SSS(0 To 6, 0 To 0) As String
@@ -248,6 +249,7 @@ Partial Module Commons
                 ' Passing False means a missing value is not an error, so this is harmless when
                 ' autostart was never set.
                 .DeleteValue(ApplicationName, False)
+                .Close()
             End With
         Catch ex As Exception
             Dim SSS(0 To 6, 0 To 0) As String
@@ -302,7 +304,7 @@ Partial Module Commons
             ' The main window is disabled so it cannot be used while options, job and activation
             ' are being wiped.
             Main.Enabled = False
-            REG_EXE_REMOVESTART(Application.ProductName, OPZ_Linguaggio)
+            REG_EXE_REMOVESTART(Application.ProductName, Verboso)
             Main.AvviaConWindowsToolStripMenuItem.Checked = False
             ' False converts to 0 when stored in this Byte option.
             OPZ_AutoStart = False

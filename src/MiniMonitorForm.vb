@@ -11,9 +11,9 @@ Public Class MiniMonitorForm
             Cursor = Cursors.Default    ' Ripristino cursore predefinito
         End If
 
-        ' Anchors the panel's bottom-right corner at the working area's size, e.g. a 1920x1040
-        ' area and this 466x306 form give 1454,734.
-        Dim myPoint As New Point(Screen.PrimaryScreen.WorkingArea.Size)
+        ' Anchors the panel's bottom-right corner at the working area's, e.g. a 1920x1040 area at
+        ' 0,40 (taskbar on top) and this 466x306 form give 1454,774.
+        Dim myPoint As New Point(Screen.PrimaryScreen.WorkingArea.Right, Screen.PrimaryScreen.WorkingArea.Bottom)
         myPoint.Offset(-Width, -Height)
         Location = myPoint
 
@@ -100,6 +100,11 @@ Public Class MiniMonitorForm
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
 
         EXIT_FROM_MOVEBOT("")
+    End Sub
+
+    ' The cursor made at each load goes with the window.
+    Private Sub MiniMonitorForm_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        Cursor.Dispose()
     End Sub
 
 

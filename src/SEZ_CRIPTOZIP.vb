@@ -29,6 +29,7 @@ Public Class SEZ_CRIPTOZIP
     Public Shared Function EncryptData(ByVal plaintext As String) _
     As String
         ' Convert the plaintext string to a byte array. 
+        K_CHOSEN()
         m_tripledes.Key = m_key
         m_tripledes.IV = m_iv
 
@@ -52,6 +53,7 @@ Public Class SEZ_CRIPTOZIP
     Public Shared Function DecryptData(ByVal encryptedtext As String) _
     As String
         ' Convert the encrypted text string to a byte array. 
+        K_CHOSEN()
         m_tripledes.Key = m_key
         m_tripledes.IV = m_iv
 
@@ -179,7 +181,11 @@ Public Class SEZ_CRIPTOZIP
             Using decompressStream As New System.IO.Compression.DeflateStream(outputStream, _
                 System.IO.Compression.CompressionMode.Decompress)
 
-                decompressStream.Read(final, 0, final.Length)
+                ' One Read may return fewer bytes than asked: read until the buffer is full.
+                Dim Letti As Integer = 0, Blocco As Integer = 1
+                While Letti < final.Length AndAlso Blocco > 0
+                    Blocco = decompressStream.Read(final, Letti, final.Length - Letti) : Letti += Blocco
+                End While
                 Return System.Text.Encoding.Unicode.GetString(final, 0, final.Length)
 
             End Using
@@ -219,7 +225,11 @@ Public Class SEZ_CRIPTOZIP
             Using decompressStream As New System.IO.Compression.DeflateStream(outputStream, _
                 System.IO.Compression.CompressionMode.Decompress)
 
-                decompressStream.Read(final, 0, final.Length)
+                ' One Read may return fewer bytes than asked: read until the buffer is full.
+                Dim Letti As Integer = 0, Blocco As Integer = 1
+                While Letti < final.Length AndAlso Blocco > 0
+                    Blocco = decompressStream.Read(final, Letti, final.Length - Letti) : Letti += Blocco
+                End While
                 Return System.Text.Encoding.Unicode.GetString(final, 0, final.Length)
 
             End Using

@@ -394,10 +394,10 @@ Public Class SEZ_FOLD
         n_test += 1
         If Verboso = True Then SEZ_LOG.WRITE(Format(n_test, "(00):") & " " & msg(OPZ_Linguaggio, 16))
         For Each strFolder As String In Main.ListBox_Folders.Items
-            ' InStr on upper-cased text finds the source anywhere in the destination, not only as
-            ' a leading path. Destination "C:\DATA\OUT" against source "C:\DATA" gives position 1
-            ' and code 16; "C:\DATA2" matches "C:\DATA" as well.
-            Dim pos As Integer = InStr(Cartella.ToUpper, strFolder.ToUpper)
+            ' InStr on upper-cased text, each path closed by a directory separator, finds the source
+            ' anywhere in the destination, not only as a leading path. Destination "C:\DATA\OUT"
+            ' against source "C:\DATA" gives position 1 and code 16; "C:\DATA2" does not match.
+            Dim pos As Integer = InStr(Cartella.ToUpper.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar, strFolder.ToUpper.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar)
             If pos <> 0 Then
                 Dim msgerr As String = msg(OPZ_Linguaggio, 1) & """" & Cartella & """ " & vbNewLine & vbNewLine & msg(OPZ_Linguaggio, 0) & msg(OPZ_Linguaggio, 6).ToUpper
 
@@ -435,7 +435,7 @@ Public Class SEZ_FOLD
         For Each strFolder As String In Main.ListBox_Folders.Items
             ' Same test with the arguments swapped: the destination text is searched inside each
             ' source. Destination "C:\DATA" against source "C:\DATA\IN" gives code 32.
-            Dim pos As Integer = InStr(strFolder.ToUpper, Cartella.ToUpper)
+            Dim pos As Integer = InStr(strFolder.ToUpper.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar, Cartella.ToUpper.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar)
             If pos <> 0 Then
                 Dim msgerr As String = msg(OPZ_Linguaggio, 1) & """" & Cartella & """ " & vbNewLine & vbNewLine & msg(OPZ_Linguaggio, 0) & msg(OPZ_Linguaggio, 7).ToUpper
 
@@ -760,8 +760,7 @@ Public Class SEZ_FOLD
         '='=============================================	'Test del numero massimo di cartelle di origine
         n_test += 1
         ' The count includes the folder ADD_SOURCE has just appended. With MAX_N_Cartelle_Origine
-        ' 2, a third pick makes Count 3 and fails with code 4, which is the code ADD_SOURCE rolls
-        ' back on.
+        ' 2, a third pick makes Count 3 and fails with code 4, and ADD_SOURCE rolls the pick back.
         If Verboso = True Then SEZ_LOG.WRITE(Format(n_test, "(00):") & " " & msg(OPZ_Linguaggio, 14))
         'Controllo che il numero delle cartelle non superi il massimo MAX_N_Cartelle_Origine
         If Main.ListBox_Folders.Items.Count > MAX_N_Cartelle_Origine Then
@@ -833,11 +832,13 @@ Public Class SEZ_FOLD
         '='=============================================	'Inclusione della Cartella destinazione nelle Cartella di origine
         n_test += 1
         If Verboso = True Then SEZ_LOG.WRITE(Format(n_test, "(00):") & " " & msg(OPZ_Linguaggio, 16))
+        Dim Uguali As Integer = 0
         For Each strFolder As String In Main.ListBox_Folders.Items
-            ' The new folder is itself in the list and would match itself as a substring, so equal
-            ' entries are skipped. A second copy of the same path is skipped the same way.
-            If strFolder = Cartella Then Continue For
-            Dim pos As Integer = InStr(Cartella.ToUpper, strFolder.ToUpper)
+            ' The new folder is itself in the list and would match itself as a substring, so its
+            ' first equal entry is skipped. A second copy of the same path matches and fails.
+            If strFolder = Cartella Then Uguali += 1
+            If strFolder = Cartella AndAlso Uguali = 1 Then Continue For
+            Dim pos As Integer = InStr(Cartella.ToUpper.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar, strFolder.ToUpper.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar)
             If pos <> 0 Then
                 Dim msgerr As String = msg(OPZ_Linguaggio, 1) & """" & Cartella & """ " & vbNewLine & vbNewLine & msg(OPZ_Linguaggio, 0) & msg(OPZ_Linguaggio, 6).ToUpper
 
@@ -877,7 +878,7 @@ Public Class SEZ_FOLD
             If strFolder = Cartella Then Continue For
             ' The source text is searched inside the new folder; equal entries were skipped just
             ' above for the same reason as in the previous test.
-            Dim pos As Integer = InStr(strFolder.ToUpper, Cartella.ToUpper)
+            Dim pos As Integer = InStr(strFolder.ToUpper.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar, Cartella.ToUpper.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar)
             If pos <> 0 Then
                 Dim msgerr As String = msg(OPZ_Linguaggio, 1) & """" & Cartella & """ " & vbNewLine & vbNewLine & msg(OPZ_Linguaggio, 0) & msg(OPZ_Linguaggio, 7).ToUpper
 
@@ -954,10 +955,8 @@ Public Class SEZ_FOLD
         Dim foldersSelected As String = ""
 
         Try
-            ' The dialog result is not checked; only an empty SelectedPath is treated as no
-            ' choice.
-            Main.FolderBrowserDialog1.ShowDialog()
-            foldersSelected = Main.FolderBrowserDialog1.SelectedPath
+            ' A cancelled dialog leaves the path empty, which is treated as no choice.
+            If Main.FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then foldersSelected = Main.FolderBrowserDialog1.SelectedPath
         Catch ex As Exception
             MSGBOX_SHOW_ERROR(ex.Message, s_Sub, Err.Number, True)
             Return False
@@ -975,25 +974,22 @@ Public Class SEZ_FOLD
             Main.Label7.Text = MAX_N_Cartelle_Origine - STATUS_N_Cartelle_Origine
 
             ' The new folder is already in the list and counted before this check runs. That is
-            ' why the count test uses ">" and why the two inclusion tests skip the entry equal to
-            ' the new folder.
+            ' why the count test uses ">" and why the two inclusion tests skip the first entry equal
+            ' to the new folder.
             Dim n As Integer = SOURCES_CHECK_ERROR(foldersSelected, True)
 
             If n <> 0 Then
-                ' Only the over-limit code 4 undoes the addition. For any other nonzero code the
-                ' folder stays listed and counted, and False is returned.
-                If n = 4 Then
-                    '***************************************************************************************************
-                    STATUS_N_Cartelle_Origine -= 1
-                    Main.Label7.Text = MAX_N_Cartelle_Origine - STATUS_N_Cartelle_Origine
-                    ' Add appends, so the last item is the folder added just above; removing it
-                    ' also keeps the counter, which was just decremented, in step with the list.
-                    Main.ListBox_Folders.Items.RemoveAt(Main.ListBox_Folders.Items.Count - 1)
-                    ' When the list becomes empty this sets SelectedIndex to -1, which clears the
-                    ' selection.
-                    Main.ListBox_Folders.SelectedIndex = Main.ListBox_Folders.Items.Count - 1
-                    '***************************************************************************************************
-                End If
+                ' Any nonzero code undoes the addition, and False is returned.
+                '***************************************************************************************************
+                STATUS_N_Cartelle_Origine -= 1
+                Main.Label7.Text = MAX_N_Cartelle_Origine - STATUS_N_Cartelle_Origine
+                ' Add appends, so the last item is the folder added just above; removing it
+                ' also keeps the counter, which was just decremented, in step with the list.
+                Main.ListBox_Folders.Items.RemoveAt(Main.ListBox_Folders.Items.Count - 1)
+                ' When the list becomes empty this sets SelectedIndex to -1, which clears the
+                ' selection.
+                Main.ListBox_Folders.SelectedIndex = Main.ListBox_Folders.Items.Count - 1
+                '***************************************************************************************************
                 Return False
             End If
 
@@ -1173,8 +1169,7 @@ Public Class SEZ_FOLD
 
         Dim strFolder As String = ""
         Try
-            Main.FolderBrowserDialog1.ShowDialog()
-            strFolder = Main.FolderBrowserDialog1.SelectedPath
+            If Main.FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then strFolder = Main.FolderBrowserDialog1.SelectedPath
         Catch ex As Exception
             MSGBOX_SHOW_ERROR(ex.Message, s_Sub, Err.Number, True)
             ' A dialog failure clears the destination to "..." rather than restoring the old one.

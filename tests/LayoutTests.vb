@@ -15,6 +15,9 @@ Public Class LayoutTests
                 For Each c As Control In f.Controls
                     AssertInside(c, l)
                 Next
+                ' Each common group of extensions has a label of its own.
+                Dim gruppi As String() = {f.SF_audio.Text, f.SF_backup.Text, f.SF_cd_dvd.Text, f.SF_compressi.Text, f.SF_documenti.Text, f.SF_exe_sys.Text, f.SF_frequenti.Text, f.SF_immagini.Text, f.SF_temp.Text, f.SF_video.Text}
+                Assert.Equal(gruppi.Length, gruppi.Distinct().Count())
             Next
             Assert.Equal("ЖУРНАЛ СОБЫТИЙ", f.GroupBox_LOG.Text)
             Assert.True(f.Width <= 1366 AndAlso f.Height <= 768)

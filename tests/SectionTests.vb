@@ -86,7 +86,7 @@ Public Class SectionTests
     End Sub
 
     <Fact>
-    Public Sub Check_up_reports_a_missing_source_in_the_log()
+    Public Sub Check_up_reports_a_missing_source_or_destination_in_the_log()
         Directory.CreateDirectory(Cartella)
         f.ListBox_Folders.Items.Clear()
         f.ListBox_Folders.Items.Add(Path.Combine(Cartella, "missing"))
@@ -103,6 +103,40 @@ Public Class SectionTests
         f.RegistroListBox.Items.Clear()
         f.ToolStripButton_FileList.PerformClick()
         Assert.Contains(f.RegistroListBox.Items.Cast(Of Object), Function(l) l.ToString.Contains("missing"))
+
+        ' A missing destination is one error of the second test, counted once in the error sum.
+        f.ListBox_Folders.Items.Clear()
+        f.ListBox_Folders.Items.Add(Cartella)
+        f.Cartella_Dest_Label.Text = Cartella & "_missing"
+        SET_CHECK()
+        Assert.Contains(f.RegistroListBox.Items.Cast(Of Object), Function(l) l.ToString.Contains("0002 - N00E0000N01E0002"))
+        Assert.Equal(2L, STATUS_ERROR_SUM)
+        Directory.Delete(Cartella, True)
+    End Sub
+
+    ' Folders whose names begin with another's ("a", "a2", "a3") are neither nested nor equal: the
+    ' check-up passes them, and a file keeps its own source folder's name in the copy and in Look's
+    ' list, whatever the folders' order.
+    <Fact>
+    Public Sub Folders_sharing_a_name_s_start_pass_the_check_up_and_keep_their_own_names()
+        Dim a As String = Path.Combine(Cartella, "a"), x As String = Path.Combine(Cartella, "a2", "x"), d As String = Path.Combine(Cartella, "a3")
+        Directory.CreateDirectory(a) : Directory.CreateDirectory(x) : Directory.CreateDirectory(d)
+        File.WriteAllText(Path.Combine(x, "f.txt"), "f")
+        f.ListBox_Folders.Items.Clear()
+        f.ListBox_Folders.Items.Add(a) : f.ListBox_Folders.Items.Add(x)
+        f.Cartella_Dest_Label.Text = d
+        f.CheckBox_VERBOSE.Checked = False
+        f.RadioButton_TMODE.Checked = True
+        f.RadioButton_COPIA.PerformClick()
+        SET_CHECK()
+        Assert.True(STATUS_CHECKUP_OK)
+        Assert.Equal(1L, THE_RUNNER())
+        Assert.Equal("f", File.ReadAllText(Path.Combine(d, "x", "f.txt")))
+
+        f.ListBox_Folders.Items.Clear()
+        f.ListBox_Folders.Items.Add(x) : f.ListBox_Folders.Items.Add(a)
+        f.ToolStripButton_Show_curr.PerformClick()
+        Assert.Contains(Path.Combine(d, "x", "f.txt"), File.ReadAllText(ListFile_Path))
         Directory.Delete(Cartella, True)
     End Sub
 

@@ -48,7 +48,7 @@ Partial Module Commons
         item(3, item_conta) = "Kopieren"
         item(4, item_conta) = "Copiar"
         item(5, item_conta) = "Copiar"
-        item(6, item_conta) = "Документы"
+        item(6, item_conta) = "Копировать"
         Main.RadioButton_COPIA.Text = item(OPZ_Linguaggio, item_conta)
 
         descr_conta = descr_conta + 1
@@ -332,7 +332,7 @@ Partial Module Commons
         item(3, item_conta) = "Kopieren"
         item(4, item_conta) = "Copiar"
         item(5, item_conta) = "Copiar"
-        item(6, item_conta) = "Документы"
+        item(6, item_conta) = "Копировать"
         item_conta = item_conta + 1 'Item successivo
         item(0, item_conta) = "Cut"
         item(1, item_conta) = "Tagliare"

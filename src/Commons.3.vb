@@ -565,7 +565,7 @@ Partial Module Commons
                     ' This matches when the source folder text, closed by a directory separator,
                     ' appears anywhere in the file path, not only at its start; "C:\Data2\a.txt"
                     ' does not match "C:\Data".
-                    If InStr(i, k.TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar) <> 0 Then
+                    If InStr(i, CARTELLA_CHIUSA(k)) <> 0 Then
                         Dim source_path As Integer
                         ' A 3-character folder is a drive root. For example, with i =
                         ' "C:\Data\a.txt" and destination "E:\Out", the result is

@@ -575,6 +575,14 @@ Partial Module Commons
 
 #Region "SUBROUTINE x Verifica se è una sotto-cartella"
     ''' <summary>
+    ''' The folder closed by one directory separator, so a text search for it finds only that
+    ''' folder and what it holds: "C:\Data" gives "C:\Data\", which "C:\Data2\a.txt" does not hold.
+    ''' </summary>
+    Public Function CARTELLA_CHIUSA(Cartella As String) As String
+        Return Cartella.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar
+    End Function
+
+    ''' <summary>
     ''' Returns 2 for an empty source and 3 for an empty destination. It returns 1 when the
     ''' destination is one of the source's immediate subfolders, and 0 otherwise. 0 is also returned
     ''' after an exception has been shown.

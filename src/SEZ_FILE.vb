@@ -355,7 +355,7 @@ Public Class SEZ_FILE
                         ' as a match, not only a prefix. The folder is closed by a directory
                         ' separator, so "C:\Data2\a.txt" does not match "C:\Data". If several
                         ' source folders match, the last one's destination is kept.
-                        If InStr(File_Ori, Folder_Ori.TrimEnd(Path.DirectorySeparatorChar) & Path.DirectorySeparatorChar) Then
+                        If InStr(File_Ori, CARTELLA_CHIUSA(Folder_Ori)) Then
                             ' A 3-character folder is a drive root such as "D:\". The first 3
                             ' characters are dropped, so "D:\a\b.txt" with destination "E:\Out"
                             ' becomes "E:\Out\a\b.txt".
@@ -1257,11 +1257,9 @@ Public Class SEZ_FILE
         lingua(6, L) = "Обнаружен общий размер файла"
 
 
-        ' The drive checked is the destination's, the first two characters of its path, e.g. "E:"
-        ' for "E:\Out". Where the destination is no existing folder on a lettered drive (none
-        ' chosen yet, a network share, or a path under Mono), it is the system directory's, e.g.
-        ' "C:", or, where the platform reports no system directory (Mono), the root of the
-        ' program's folder.
+        ' The drive checked is an existing destination's, e.g. "E:" for "E:\Out". With no such
+        ' drive letter (none chosen yet, a network share, Mono) it is the system directory's, e.g.
+        ' "C:", or where the platform reports none (Mono), the root of the program's folder.
         Dim Drive As String = Left(System.Environment.SystemDirectory.ToString, 2)
         If Mid(JOB_Cartella_di_Destinazione, 2, 1) = ":" AndAlso Directory.Exists(JOB_Cartella_di_Destinazione) Then Drive = Left(JOB_Cartella_di_Destinazione, 2)
         If Drive = "" Then Drive = IO.Path.GetPathRoot(My.Application.Info.DirectoryPath)

@@ -397,7 +397,7 @@ Public Class SEZ_FOLD
             ' InStr on upper-cased text, each path closed by a directory separator, finds the source
             ' anywhere in the destination, not only as a leading path. Destination "C:\DATA\OUT"
             ' against source "C:\DATA" gives position 1 and code 16; "C:\DATA2" does not match.
-            Dim pos As Integer = InStr(Cartella.ToUpper.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar, strFolder.ToUpper.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar)
+            Dim pos As Integer = InStr(CARTELLA_CHIUSA(Cartella.ToUpper), CARTELLA_CHIUSA(strFolder.ToUpper))
             If pos <> 0 Then
                 Dim msgerr As String = msg(OPZ_Linguaggio, 1) & """" & Cartella & """ " & vbNewLine & vbNewLine & msg(OPZ_Linguaggio, 0) & msg(OPZ_Linguaggio, 6).ToUpper
 
@@ -435,7 +435,7 @@ Public Class SEZ_FOLD
         For Each strFolder As String In Main.ListBox_Folders.Items
             ' Same test with the arguments swapped: the destination text is searched inside each
             ' source. Destination "C:\DATA" against source "C:\DATA\IN" gives code 32.
-            Dim pos As Integer = InStr(strFolder.ToUpper.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar, Cartella.ToUpper.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar)
+            Dim pos As Integer = InStr(CARTELLA_CHIUSA(strFolder.ToUpper), CARTELLA_CHIUSA(Cartella.ToUpper))
             If pos <> 0 Then
                 Dim msgerr As String = msg(OPZ_Linguaggio, 1) & """" & Cartella & """ " & vbNewLine & vbNewLine & msg(OPZ_Linguaggio, 0) & msg(OPZ_Linguaggio, 7).ToUpper
 
@@ -838,7 +838,7 @@ Public Class SEZ_FOLD
             ' first equal entry is skipped. A second copy of the same path matches and fails.
             If strFolder = Cartella Then Uguali += 1
             If strFolder = Cartella AndAlso Uguali = 1 Then Continue For
-            Dim pos As Integer = InStr(Cartella.ToUpper.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar, strFolder.ToUpper.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar)
+            Dim pos As Integer = InStr(CARTELLA_CHIUSA(Cartella.ToUpper), CARTELLA_CHIUSA(strFolder.ToUpper))
             If pos <> 0 Then
                 Dim msgerr As String = msg(OPZ_Linguaggio, 1) & """" & Cartella & """ " & vbNewLine & vbNewLine & msg(OPZ_Linguaggio, 0) & msg(OPZ_Linguaggio, 6).ToUpper
 
@@ -878,7 +878,7 @@ Public Class SEZ_FOLD
             If strFolder = Cartella Then Continue For
             ' The source text is searched inside the new folder; equal entries were skipped just
             ' above for the same reason as in the previous test.
-            Dim pos As Integer = InStr(strFolder.ToUpper.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar, Cartella.ToUpper.TrimEnd(IO.Path.DirectorySeparatorChar) & IO.Path.DirectorySeparatorChar)
+            Dim pos As Integer = InStr(CARTELLA_CHIUSA(strFolder.ToUpper), CARTELLA_CHIUSA(Cartella.ToUpper))
             If pos <> 0 Then
                 Dim msgerr As String = msg(OPZ_Linguaggio, 1) & """" & Cartella & """ " & vbNewLine & vbNewLine & msg(OPZ_Linguaggio, 0) & msg(OPZ_Linguaggio, 7).ToUpper
 

@@ -304,11 +304,9 @@ Partial Module Commons
         If String.IsNullOrEmpty(input) Then
             Throw New ArgumentException("Stringa nulla o vuota")
         End If
-        Dim response As String
         ' Only the first character changes and the rest is copied as is. For example, "eliminare"
         ' gives "Eliminare" and "cOPIA" gives "COPIA". ToUpper follows the current culture.
-        response = input.First().ToString().ToUpper() + String.Join("", input.Skip(1))
-        Return response
+        Return input.First().ToString().ToUpper() + String.Join("", input.Skip(1))
 
     End Function
 

@@ -15,12 +15,12 @@ Partial Module Commons
     ''' </summary>
     Public Function THE_RUNNER() As Long
         '~~~~~~~~~~~~~~~~~~~ CHI SONO ~~~~~~~~~~~~~~~~~~~
-        Dim StackTrace1 As New System.Diagnostics.StackTrace
+        Dim st As New System.Diagnostics.StackTrace
         Dim DOVE_SONO As String
         ' Replace with start position 1 turns every dot into "->". For a type "A.B" this gives
         ' "{A->B->THE_RUNNER}".
-        DOVE_SONO = "{" & Replace(StackTrace1.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->", 1) &
-                    "->" & StackTrace1.GetFrame(0).GetMethod().Name.ToString & "}"
+        DOVE_SONO = "{" & Replace(st.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->", 1) &
+                    "->" & st.GetFrame(0).GetMethod().Name.ToString & "}"
         SUBROUTINE(DOVE_SONO)
         '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
 

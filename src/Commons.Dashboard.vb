@@ -119,17 +119,17 @@ Partial Module Commons
             SEZ_LOG.WRITE(">> : " & translate(OPZ_Linguaggio, 2))
             final_question = False
         Else
-            Dim message As DialogResult
-            Dim tt As String = ""
+            Dim answer As DialogResult
+            Dim question As String = ""
             ' A caller-supplied text is shown on its own line above the standard question.
             If FinalText = "" Then
-                tt = translate(OPZ_Linguaggio, 0)
+                question = translate(OPZ_Linguaggio, 0)
             Else
-                tt = FinalText & vbCrLf & translate(OPZ_Linguaggio, 0)
+                question = FinalText & vbCrLf & translate(OPZ_Linguaggio, 0)
             End If
-            message = MSGBOX_SHOW_QUESTION(tt)
+            answer = MSGBOX_SHOW_QUESTION(question)
 
-            If message = System.Windows.Forms.DialogResult.Yes Then
+            If answer = System.Windows.Forms.DialogResult.Yes Then
                 ' End stops the process at once without raising form closing events or calling
                 ' Dispose, so the job and options must be saved before it.
                 SEZ_JOB.SET_VAR(False, "")

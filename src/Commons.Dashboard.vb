@@ -553,8 +553,8 @@ Partial Module Commons
         ReDim STATUS_File_Destinazione(STATUS_File_Origine.GetUpperBound(0))
         ' If the checkup failed, the array keeps its size but every entry stays Nothing.
         If STATUS_CHECKUP_OK Then
-            For Each i As String In STATUS_File_Origine
-                For Each k As String In JOB_Cartelle_di_Origine
+            For Each File_Ori As String In STATUS_File_Origine
+                For Each Folder_Ori As String In JOB_Cartelle_di_Origine
                     ' Stop is tested on every inner step. The remaining destination entries stay
                     ' Nothing and the panel is reset before leaving.
                     If STATUS_JOB_is_STOPPED Then
@@ -565,19 +565,19 @@ Partial Module Commons
                     ' This matches when the source folder text, closed by a directory separator,
                     ' appears anywhere in the file path, not only at its start; "C:\Data2\a.txt"
                     ' does not match "C:\Data".
-                    If InStr(i, CARTELLA_CHIUSA(k)) <> 0 Then
-                        Dim source_path As Integer
-                        ' A 3-character folder is a drive root. For example, with i =
+                    If InStr(File_Ori, CARTELLA_CHIUSA(Folder_Ori)) <> 0 Then
+                        Dim sep_pos As Integer
+                        ' A 3-character folder is a drive root. For example, with File_Ori =
                         ' "C:\Data\a.txt" and destination "E:\Out", the result is
                         ' "E:\Out\Data\a.txt".
-                        If k.Length = 3 Then
+                        If Folder_Ori.Length = 3 Then
                             ' Questo rappresenta le directory principali nel caso in cui si utilizzi C:\ o D:\
-                            STATUS_File_Destinazione(dest_ID) = JOB_Cartella_di_Destinazione & "\" & Microsoft.VisualBasic.Right(i, i.Length - 3)
+                            STATUS_File_Destinazione(dest_ID) = JOB_Cartella_di_Destinazione & "\" & Microsoft.VisualBasic.Right(File_Ori, File_Ori.Length - 3)
                         Else
                             ' Questo rappresenta le directory a partire dalla 2 sotto-cartella
-                            source_path = InStrRev(k, Path.DirectorySeparatorChar)
+                            sep_pos = InStrRev(Folder_Ori, Path.DirectorySeparatorChar)
                             Dim pp As String
-                            pp = Mid(i, source_path, Len(i))
+                            pp = Mid(File_Ori, sep_pos, Len(File_Ori))
                             ' pp always starts with the directory separator, so the destination
                             ' folder must not end with one.
                             STATUS_File_Destinazione(dest_ID) = JOB_Cartella_di_Destinazione & pp

@@ -346,7 +346,7 @@ Partial Module Commons
         Main.Visible = False
         ' The 500 ms is only a requested display time, because Windows applies its own minimum and
         ' maximum and the balloon may stay longer. The title is the assembly's product name.
-        If ShowBallon Then Main.NotifyIcon1.ShowBalloonTip(500, Application.ProductName.ToString(), MSG(OPZ_Linguaggio, 0), ToolTipIcon.Info)
+        If ShowBallon Then Main.NotifyIcon1.ShowBalloonTip(500, Application.ProductName, MSG(OPZ_Linguaggio, 0), ToolTipIcon.Info)
 
     End Sub
 #End Region

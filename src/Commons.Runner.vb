@@ -224,9 +224,8 @@ Partial Module Commons
     ''' </summary>
     Public Function ERROR_DECODE(ByVal Error_Code As String, Optional Verboso As Boolean = True) As Integer
         Dim Error_Decode_Value As Integer = 0
-        Dim CharArray As Char() = Error_Code.ToCharArray()
 
-        For Each a As Char In CharArray
+        For Each a As Char In Error_Code.ToCharArray()
             Error_Decode_Value = Error_Decode_Value + Microsoft.VisualBasic.Asc(a)
         Next
         If Verboso Then WRITE(Error_Decode_Value)

@@ -20,7 +20,7 @@ Partial Module Commons
         Dim st As New StackTrace
         ' Dots in the current type's full name become "->", and the method name is appended. Type
         ' A.B with method M gives "{A->B->M}".
-        Dim NOME_FUNZIONE As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim NOME_FUNZIONE As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}"
         SUBROUTINE(NOME_FUNZIONE)
 
         '  ╔══════════════════════════════════════════════════════════════════════════════════════════════════╗
@@ -628,7 +628,7 @@ Partial Module Commons
 #Region "SUBROUTINE x MSG BOX - MSGBOX_SHOW_QUESTION"
     Public Function MSGBOX_SHOW_QUESTION(Domanda As String) As DialogResult
         Dim st As New StackTrace
-        Dim NOME_FUNZIONE As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim NOME_FUNZIONE As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}"
         SUBROUTINE(NOME_FUNZIONE)
 
         '  ╔══════════════════════════════════════════════════════════════════════════════════════════════════╗
@@ -684,7 +684,7 @@ Partial Module Commons
     ''' </summary>
     Public Function MSGBOX_SHOW_INFO(Informazione As String, Optional Icona As Byte = 0)
         Dim st As New StackTrace
-        Dim NOME_FUNZIONE As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim NOME_FUNZIONE As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}"
         SUBROUTINE(NOME_FUNZIONE)
 
         '  ╔══════════════════════════════════════════════════════════════════════════════════════════════════╗

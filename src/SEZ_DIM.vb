@@ -29,7 +29,7 @@ Public Class SEZ_DIM
     ''' </summary>
     Public Shared Function CHK_ERROR(Verboso As Boolean) As Integer
         Dim Current_Routine As New Diagnostics.StackTrace
-        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name & "}"
         If Verboso Then SEZ_LOG.SUBROUTINE(Nome_Routine)
 
         Dim lingua(6, 99) As String

@@ -12,7 +12,7 @@ Public Class SEZ_TIME
             ' Thirty-one years is about 978 million seconds. That stays under Integer.MaxValue
             ' (2,147,483,647), which is the limit of the seconds argument to New TimeSpan(0, 0,
             ' s).
-            .DateTimePicker_DATA.MaxDate = Now.AddYears(Int(31))
+            .DateTimePicker_DATA.MaxDate = Now.AddYears(31)
         End With
 
         SHOW_CALCULATION()
@@ -59,8 +59,7 @@ Public Class SEZ_TIME
         If STATUS_TIME_CONTO_ALLA_ROVESCIA >= 0 Then
             ' TimeSpan.ToString shows days once the value passes 24 hours. For example, 90061
             ' seconds shows as "1.01:01:01".
-            Dim ts As TimeSpan = New TimeSpan(0, 0, STATUS_TIME_CONTO_ALLA_ROVESCIA)
-            Return ts.ToString()
+            Return New TimeSpan(0, 0, STATUS_TIME_CONTO_ALLA_ROVESCIA).ToString()
         Else
             ' A negative value means the countdown has run out, so the timer stops here and the
             ' display freezes at zero.
@@ -170,8 +169,7 @@ Public Class SEZ_TIME
         If Counttoalarm >= 0 Then
             ' The format matches SHOW_COUNTDOWN. This only previews the time to the next start and
             ' touches no timer.
-            Dim ts As TimeSpan = New TimeSpan(0, 0, Counttoalarm)
-            MONITOR_Next_Start = ts.ToString()
+            MONITOR_Next_Start = New TimeSpan(0, 0, Counttoalarm).ToString()
         Else
             MONITOR_Next_Start = "00:00:00"
         End If
@@ -191,7 +189,7 @@ Public Class SEZ_TIME
         Dim currentStackTrace As New StackTrace
         ' Frame 0 is this method itself. Dots in the type name become "->", and the result is
         ' wrapped in braces for the log and error box.
-        Dim MyTraceReflectedType As String = "{" & Replace(currentStackTrace.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & currentStackTrace.GetFrame(0).GetMethod().Name.ToString & "}"
+        Dim MyTraceReflectedType As String = "{" & Replace(currentStackTrace.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & currentStackTrace.GetFrame(0).GetMethod().Name & "}"
         If Verboso Then SEZ_LOG.SUBROUTINE(MyTraceReflectedType)
 
         ' Imposta stato in errore

@@ -149,13 +149,13 @@ Partial Module Commons
         End If
 
         ' Cache directories
-        Dim diR4 As DirectoryInfo() = dir.GetDirectories()
+        Dim dirs As DirectoryInfo() = dir.GetDirectories()
 
         ' Scorre le Directory
-        For Each diR5 In diR4
-            Main.RegistroListBox.Items.Add(diR5.FullName)
+        For Each subDir In dirs
+            Main.RegistroListBox.Items.Add(subDir.FullName)
             Try
-                LISTAFILE(diR5.FullName)
+                LISTAFILE(subDir.FullName)
             Catch ex As Exception
                 Main.RegistroListBox.Items.Add(ex.Message)
             End Try
@@ -166,13 +166,13 @@ Partial Module Commons
             ' "*.*" also matches names without an extension, so every file in this folder is
             ' counted. For example, a tree with 3 files at the top and 2 in one subfolder adds 5
             ' to the total.
-            Dim fIL01 As FileInfo() = dir.GetFiles("*.*", SearchOption.TopDirectoryOnly)
-            For Each fIL02 In fIL01
+            Dim files As FileInfo() = dir.GetFiles("*.*", SearchOption.TopDirectoryOnly)
+            For Each file In files
                 STATUS_N_File_Origine += 1
                 ' String copy of the running count for the mini monitor, refreshed on every file.
                 MONITOR_Num_File = STATUS_N_File_Origine.ToString
 
-                Main.RegistroListBox.Items.Add(fIL02)
+                Main.RegistroListBox.Items.Add(file)
             Next
         Catch ex As Exception
             Main.RegistroListBox.Items.Add(ex.Message)

@@ -604,11 +604,11 @@ Partial Module Commons
         Dim Res_Verifica As Integer = 0
         Try
             'Ciclo sulle sotto-cartelle dell'origine per verificare se contengono la destinazione.
-            Dim StrCurrentDir = System.IO.Directory.GetDirectories(Origine)
+            Dim SottoCartelle = System.IO.Directory.GetDirectories(Origine)
             ' Only direct children are checked, not deeper levels or the source itself. The match
             ' is an exact case-insensitive string comparison, so "C:\A\B" and "C:\A\B\" do not
             ' match.
-            For Each cartella In StrCurrentDir
+            For Each cartella In SottoCartelle
                 If cartella.ToUpper = Destinazione.ToUpper Then
                     Res_Verifica += 1
                 End If

@@ -189,8 +189,8 @@ Public Class SEZ_TIME
         Dim currentStackTrace As New StackTrace
         ' Frame 0 is this method itself. Dots in the type name become "->", and the result is
         ' wrapped in braces for the log and error box.
-        Dim MyTraceReflectedType As String = "{" & Replace(currentStackTrace.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & currentStackTrace.GetFrame(0).GetMethod().Name & "}"
-        If Verboso Then SEZ_LOG.SUBROUTINE(MyTraceReflectedType)
+        Dim Nome_Routine As String = "{" & Replace(currentStackTrace.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & currentStackTrace.GetFrame(0).GetMethod().Name & "}"
+        If Verboso Then SEZ_LOG.SUBROUTINE(Nome_Routine)
 
         ' Imposta stato in errore
         Dim MyErr As Integer = 0
@@ -340,7 +340,7 @@ Public Class SEZ_TIME
                         SEZ_LOG.LINE("━"c, 60, 0)
                         ' The error box is shown only in verbose mode. A silent call just returns
                         ' 8.
-                        Call MSGBOX_SHOW_ERROR(TESTO, MyTraceReflectedType, MyErr, False)
+                        Call MSGBOX_SHOW_ERROR(TESTO, Nome_Routine, MyErr, False)
                     End If
                     Return MyErr
                 Else
@@ -351,7 +351,7 @@ Public Class SEZ_TIME
             Catch ex As Exception
                 ' Code 4 covers any exception from the calculation, including a picker text that
                 ' cannot be parsed.
-                Call MSGBOX_SHOW_ERROR(ex, MyTraceReflectedType, Err.Number, Verboso)
+                Call MSGBOX_SHOW_ERROR(ex, Nome_Routine, Err.Number, Verboso)
                 MyErr = 4
                 Return MyErr
             End Try

@@ -918,8 +918,8 @@ Public Class SEZ_FILE
 
             '   SET BUFFER
             Dim BufferZero(Magic_number_Custom_bound_buffer_value) As Byte
-            Dim O_r_i_g_i_n_s As Long = 0
-            Dim D_e_s_t_i_n_a_z_i_o_n_e As Long = 0
+            Dim Byte_Copiati As Long = 0
+            Dim Lunghezza_File As Long = 0
 
             ' This branch is skipped when the destination exists and overwriting is off. The else
             ' branch then returns the existing destination's length, so byte totals still advance.
@@ -936,26 +936,26 @@ Public Class SEZ_FILE
 
                     '   COPY PROCESS
                     Dim aFile_Destinazione As FileStream = File.Create(File_Destinazione)
-                    D_e_s_t_i_n_a_z_i_o_n_e = aFile_Origine.Length
+                    Lunghezza_File = aFile_Origine.Length
 
                     Dim Readed As Integer
-                    PROGRESS_BAR_P_DIM_PARZIALE = D_e_s_t_i_n_a_z_i_o_n_e
-                    Dim total_loop As Long = Int(D_e_s_t_i_n_a_z_i_o_n_e / Magic_number_Custom_bound_buffer_value) + 1
+                    PROGRESS_BAR_P_DIM_PARZIALE = Lunghezza_File
+                    Dim total_loop As Long = Int(Lunghezza_File / Magic_number_Custom_bound_buffer_value) + 1
 
                     ' The loop ends when the position reaches the length taken at open. A 0-byte
                     ' file never enters it and the function returns 0.
-                    While aFile_Origine.Position < D_e_s_t_i_n_a_z_i_o_n_e
+                    While aFile_Origine.Position < Lunghezza_File
 
                         Readed = aFile_Origine.Read(BufferZero, 0, Magic_number_Custom_bound_buffer_value)
                         aFile_Destinazione.Write(BufferZero, 0, Readed)
-                        O_r_i_g_i_n_s = aFile_Origine.Position
+                        Byte_Copiati = aFile_Origine.Position
 
-                        STATUS_DIM_TMP_curr = O_r_i_g_i_n_s
+                        STATUS_DIM_TMP_curr = Byte_Copiati
                         ' Job-wide running total: the bytes in STATUS_Byte_Elab_TOTALI plus this
                         ' file's current position.
                         STATUS_Byte_Elab_CORRENTI = STATUS_Byte_Elab_TOTALI + STATUS_DIM_TMP_curr
 
-                        PROGRESS_BAR_P_DIM_CORRENTE = O_r_i_g_i_n_s
+                        PROGRESS_BAR_P_DIM_CORRENTE = Byte_Copiati
 
 
                         ' test_stop limits the stop message and the dashboard disabling to once
@@ -967,7 +967,7 @@ Public Class SEZ_FILE
                             test_stop = False
                         End If
 
-                        If D_e_s_t_i_n_a_z_i_o_n_e > 0 Then
+                        If Lunghezza_File > 0 Then
                             '   PARTIAL PROGRESS
                             contatore += 1
                             ' This gives about five progress updates per file: total_loop is the
@@ -977,7 +977,7 @@ Public Class SEZ_FILE
                             ' read updates.
                             Dim K2_Buff_calculation As Long = Int(total_loop / 5) + 1
                             If (contatore Mod K2_Buff_calculation) = 0 Then
-                                Progresso_Parziale(O_r_i_g_i_n_s, D_e_s_t_i_n_a_z_i_o_n_e)
+                                Progresso_Parziale(Byte_Copiati, Lunghezza_File)
                                 Progresso_Totale(STATUS_Byte_Elab_CORRENTI, PROGRESS_BAR_T_DIM_TOTALE)
                             End If
                             Application.DoEvents()
@@ -991,14 +991,14 @@ Public Class SEZ_FILE
                 '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
                 Progresso_Parziale(1, 1)
                 Main.GroupBox_DASH.Enabled = True
-                Return O_r_i_g_i_n_s
+                Return Byte_Copiati
             Else
                 Progresso_Parziale(1, 1)
-                D_e_s_t_i_n_a_z_i_o_n_e = FileLen(File_Destinazione)
+                Lunghezza_File = FileLen(File_Destinazione)
                 Application.DoEvents()
                 Main.GroupBox_DASH.Enabled = True
 
-                Return D_e_s_t_i_n_a_z_i_o_n_e
+                Return Lunghezza_File
             End If
         Catch ex As Exception
             Progresso_Parziale(1, 1)
@@ -1046,8 +1046,8 @@ Public Class SEZ_FILE
 
             '   SET BUFFER
             Dim BufferZero(Magic_number_Custom_bound_buffer_value) As Byte
-            Dim O_r_i_g_i_n_s As Long = 0
-            Dim D_e_s_t_i_n_a_z_i_o_n_e As Long = 0
+            Dim Byte_Copiati As Long = 0
+            Dim Lunghezza_File As Long = 0
 
 
             If Sovrascrivi_Destinazione = True Or IO.File.Exists(File_Destinazione) = False Then
@@ -1062,22 +1062,22 @@ Public Class SEZ_FILE
 
                     '   COPY PROCESS
                     Dim aFile_Destinazione As FileStream = File.Create(File_Destinazione)
-                    D_e_s_t_i_n_a_z_i_o_n_e = aFile_Origine.Length
+                    Lunghezza_File = aFile_Origine.Length
 
                     Dim Readed As Integer
-                    PROGRESS_BAR_P_DIM_PARZIALE = D_e_s_t_i_n_a_z_i_o_n_e
-                    Dim total_loop As Long = Int(D_e_s_t_i_n_a_z_i_o_n_e / Magic_number_Custom_bound_buffer_value) + 1
+                    PROGRESS_BAR_P_DIM_PARZIALE = Lunghezza_File
+                    Dim total_loop As Long = Int(Lunghezza_File / Magic_number_Custom_bound_buffer_value) + 1
 
-                    While aFile_Origine.Position < D_e_s_t_i_n_a_z_i_o_n_e
+                    While aFile_Origine.Position < Lunghezza_File
 
                         Readed = aFile_Origine.Read(BufferZero, 0, Magic_number_Custom_bound_buffer_value)
                         aFile_Destinazione.Write(BufferZero, 0, Readed)
-                        O_r_i_g_i_n_s = aFile_Origine.Position
+                        Byte_Copiati = aFile_Origine.Position
 
-                        STATUS_DIM_TMP_curr = O_r_i_g_i_n_s
+                        STATUS_DIM_TMP_curr = Byte_Copiati
                         STATUS_Byte_Elab_CORRENTI = STATUS_Byte_Elab_TOTALI + STATUS_DIM_TMP_curr
 
-                        PROGRESS_BAR_P_DIM_CORRENTE = O_r_i_g_i_n_s
+                        PROGRESS_BAR_P_DIM_CORRENTE = Byte_Copiati
 
 
                         If STATUS_JOB_is_STOPPED And test_stop = True Then
@@ -1086,12 +1086,12 @@ Public Class SEZ_FILE
                             test_stop = False
                         End If
 
-                        If D_e_s_t_i_n_a_z_i_o_n_e > 0 Then
+                        If Lunghezza_File > 0 Then
                             '   PARTIAL PROGRESS
                             contatore += 1
                             Dim K2_Buff_calculation As Long = Int(total_loop / 5) + 1
                             If (contatore Mod K2_Buff_calculation) = 0 Then
-                                Progresso_Parziale(O_r_i_g_i_n_s, D_e_s_t_i_n_a_z_i_o_n_e)
+                                Progresso_Parziale(Byte_Copiati, Lunghezza_File)
                                 Progresso_Totale(STATUS_Byte_Elab_CORRENTI, PROGRESS_BAR_T_DIM_TOTALE)
                             End If
                             Application.DoEvents()
@@ -1106,13 +1106,13 @@ Public Class SEZ_FILE
                 Progresso_Parziale(1, 1)
                 Main.GroupBox_DASH.Enabled = True
                 Kill(File_Origine)
-                Return O_r_i_g_i_n_s
+                Return Byte_Copiati
             Else
                 Progresso_Parziale(1, 1)
-                D_e_s_t_i_n_a_z_i_o_n_e = FileLen(File_Destinazione)
+                Lunghezza_File = FileLen(File_Destinazione)
                 Application.DoEvents()
                 Main.GroupBox_DASH.Enabled = True
-                Return D_e_s_t_i_n_a_z_i_o_n_e
+                Return Lunghezza_File
             End If
         Catch ex As Exception
             Progresso_Parziale(1, 1)

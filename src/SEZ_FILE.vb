@@ -248,8 +248,8 @@ Public Class SEZ_FILE
             Main.TextBox_EXTs.Text = JOB_Estensioni_Personalizzate
         End If
 
-        For Each foo As Char In Stringa_Modified
-            JOB_Custom_Stringa &= foo
+        For Each Flag As Char In Stringa_Modified
+            JOB_Custom_Stringa &= Flag
         Next
 
         Main.TextBox_EXTs.Text = JOB_Estensioni_Personalizzate
@@ -536,8 +536,8 @@ Public Class SEZ_FILE
         End If
         Dim Str_Invalid_Path_Char As String = ""
         Dim InvalidPathChars() As Char = IO.Path.GetInvalidPathChars()
-        For Each foo As Char In InvalidPathChars
-            Str_Invalid_Path_Char &= foo
+        For Each Invalid_Char As Char In InvalidPathChars
+            Str_Invalid_Path_Char &= Invalid_Char
         Next
         ' The dot is added because list entries are stored without it ("mp3,wav"). An entry
         ' written as ".mp3" or "tar.gz" therefore fails this check.

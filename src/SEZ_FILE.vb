@@ -616,7 +616,7 @@ Public Class SEZ_FILE
         lingua(3, L) = "{Dateigröße}" : lingua(4, L) = "{Tamaño del archivo}" : lingua(5, L) = "{Tamanho do arquivo}"
         lingua(6, L) = "{Размер файла}"
 
-        Dim Error_swap As Integer = 0
+        Dim Error_Number As Integer = 0
         Try
             Dim LISTA_CARTELLE As ArrayList
 
@@ -745,10 +745,10 @@ Public Class SEZ_FILE
                 End If
             End If
             If Verboso Then MSGBOX_SHOW_ERROR(ex, Nome_Routine, Err().Number, True)
-            Error_swap = Err().Number
+            Error_Number = Err().Number
         End Try
 
-        Return Error_swap
+        Return Error_Number
     End Function
     ''' <summary>
     ''' Resets the counters, scans each source folder in order and trims STATUS_File_Origine to the

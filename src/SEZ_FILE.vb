@@ -1260,7 +1260,7 @@ Public Class SEZ_FILE
         ' The drive checked is an existing destination's, e.g. "E:" for "E:\Out". With no such
         ' drive letter (none chosen yet, a network share, Mono) it is the system directory's, e.g.
         ' "C:", or where the platform reports none (Mono), the root of the program's folder.
-        Dim Drive As String = Left(System.Environment.SystemDirectory.ToString, 2)
+        Dim Drive As String = Left(System.Environment.SystemDirectory, 2)
         If Mid(JOB_Cartella_di_Destinazione, 2, 1) = ":" AndAlso Directory.Exists(JOB_Cartella_di_Destinazione) Then Drive = Left(JOB_Cartella_di_Destinazione, 2)
         If Drive = "" Then Drive = IO.Path.GetPathRoot(My.Application.Info.DirectoryPath)
         Dim Unita_Destinazione_free As Long = My.Computer.FileSystem.GetDriveInfo(Drive).TotalFreeSpace

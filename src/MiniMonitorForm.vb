@@ -1,6 +1,6 @@
 Public Class MiniMonitorForm
 
-    Private Sub Form5_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub MiniMonitorForm_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         TRADUCI_TRAYICON()
 

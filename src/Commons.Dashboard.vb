@@ -73,7 +73,7 @@ Partial Module Commons
         ' Frame 0 of a fresh StackTrace is this method itself, so the log tag reads like
         ' "{MoveBOT_2020->Commons->EXIT_FROM_MOVEBOT}", with the dots of the type name turned into
         ' "->".
-        Routine_Origine = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}"
+        Routine_Origine = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(Routine_Origine)
 
         Dim final_question As Boolean = True
@@ -169,7 +169,7 @@ Partial Module Commons
         ' Ottiene le informazioni locali sulla pila
         Dim st As StackTrace, Routine_Origine As String
         st = New StackTrace
-        Routine_Origine = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}"
+        Routine_Origine = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(Routine_Origine)
 
 
@@ -269,7 +269,7 @@ Partial Module Commons
         ' Ottiene le informazioni locali sulla pila
         Dim st As StackTrace, Routine_Origine As String
         st = New StackTrace
-        Routine_Origine = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}"
+        Routine_Origine = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(Routine_Origine)
 
 
@@ -528,7 +528,7 @@ Partial Module Commons
         ' Ottiene le informazioni locali sulla pila
         Dim st As StackTrace, Routine_Origine As String
         st = New StackTrace
-        Routine_Origine = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}"
+        Routine_Origine = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(Routine_Origine)
 
 
@@ -609,7 +609,7 @@ Partial Module Commons
         ' Ottiene le informazioni locali sulla pila
         Dim st As StackTrace, Routine_Origine As String
         st = New StackTrace
-        Routine_Origine = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}"
+        Routine_Origine = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(Routine_Origine)
 
 

@@ -243,7 +243,7 @@ Partial Module Commons
 
         ' Elabora stack e contesto
         Dim st = New StackTrace()
-        Dim fn As String = "{" & Replace(st.GetFrame(0).GetMethod().ReflectedType.ToString(), ".", "->") & "->" & st.GetFrame(0).GetMethod().Name.ToString & "}"
+        Dim fn As String = "{" & Replace(st.GetFrame(0).GetMethod().ReflectedType.ToString(), ".", "->") & "->" & st.GetFrame(0).GetMethod().Name & "}"
 
         Dim Result As String = ""
         Dim Remainder As Long = 0
@@ -269,7 +269,7 @@ Partial Module Commons
 
         ' Elabora stack e contesto
         Dim st = New StackTrace()
-        Dim fn As String = "{" & Replace(st.GetFrame(0).GetMethod().ReflectedType.ToString(), ".", "->") & "->" & st.GetFrame(0).GetMethod().Name.ToString & "}"
+        Dim fn As String = "{" & Replace(st.GetFrame(0).GetMethod().ReflectedType.ToString(), ".", "->") & "->" & st.GetFrame(0).GetMethod().Name & "}"
 
         Dim Digit As Integer = 0
         Dim Result As Long = 0
@@ -323,7 +323,7 @@ Partial Module Commons
 
         ' Elabora stack e contesto
         Dim st = New StackTrace()
-        Dim fn As String = "{" & Replace(st.GetFrame(0).GetMethod().ReflectedType.ToString(), ".", "->") & "->" & st.GetFrame(0).GetMethod().Name.ToString & "}"
+        Dim fn As String = "{" & Replace(st.GetFrame(0).GetMethod().ReflectedType.ToString(), ".", "->") & "->" & st.GetFrame(0).GetMethod().Name & "}"
         If Verboso Then SEZ_LOG.SUBROUTINE(fn)
 
         Dim i As Integer = 0

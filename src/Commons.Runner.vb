@@ -20,7 +20,7 @@ Partial Module Commons
         ' Replace with start position 1 turns every dot into "->". For a type "A.B" this gives
         ' "{A->B->THE_RUNNER}".
         DOVE_SONO = "{" & Replace(st.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->", 1) &
-                    "->" & st.GetFrame(0).GetMethod().Name.ToString & "}"
+                    "->" & st.GetFrame(0).GetMethod().Name & "}"
         SUBROUTINE(DOVE_SONO)
         '~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~~
 

@@ -213,7 +213,7 @@ Partial Module Commons
         Dim st As New StackTrace
         ' Frame 0 is the current method. The dots in the type name become "->", so a type
         ' "A.Commons" with method "FULL_RESET" gives "{A->Commons->FULL_RESET}".
-        Dim FUNCNAME As String = "{" + Replace(st.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") + "->" + st.GetFrame(0).GetMethod().Name.ToString() + "}"
+        Dim FUNCNAME As String = "{" + Replace(st.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") + "->" + st.GetFrame(0).GetMethod().Name + "}"
         If Verboso = True Then SUBROUTINE(FUNCNAME)
         Try
             ' Aggiunge il programma che sta avviandosi ai registri di Windows in modo da farlo partire in automatico al successico avvio di sistema oprtativo
@@ -239,7 +239,7 @@ Partial Module Commons
     End Sub
     Public Sub REG_EXE_REMOVESTART(ApplicationName As String, Optional Verboso As Boolean = True)
         Dim st As New StackTrace
-        Dim FUNCNAME As String = "{" + Replace(st.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") + "->" + st.GetFrame(0).GetMethod().Name.ToString() + "}"
+        Dim FUNCNAME As String = "{" + Replace(st.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") + "->" + st.GetFrame(0).GetMethod().Name + "}"
         If Verboso = True Then SUBROUTINE(FUNCNAME)
         Try
             ' Rimuove il programma dai registri di Windows in modo che non parta in automatico all'avvio del sistema operativo

@@ -15,7 +15,7 @@ Partial Public Class Main
     ''' </summary>
     Private Sub Main_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim st As New StackTrace
-        SEZ_LOG.SUBROUTINE("{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}")
+        SEZ_LOG.SUBROUTINE("{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}")
 
         SEZ_OPZ.LOAD()
         CODE_VALIDATOR()
@@ -443,7 +443,7 @@ Partial Public Class Main
             FileOpen(160, Est_Pers_Path, OpenMode.Input)
             TextBox_EXTs.Text = LineInput(160)
         Catch ex As Exception
-            MSGBOX_SHOW_ERROR(ex, "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}", Err.Number, True)
+            MSGBOX_SHOW_ERROR(ex, "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}", Err.Number, True)
         End Try
         FileClose(160)
     End Sub
@@ -454,7 +454,7 @@ Partial Public Class Main
             FileOpen(160, Est_Pers_Path, OpenMode.Output)
             PrintLine(160, TextBox_EXTs.Text)
         Catch ex As Exception
-            MSGBOX_SHOW_ERROR(ex, "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}", Err.Number, True)
+            MSGBOX_SHOW_ERROR(ex, "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}", Err.Number, True)
         End Try
         FileClose(160)
     End Sub

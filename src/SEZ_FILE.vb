@@ -278,7 +278,7 @@ Public Class SEZ_FILE
         Dim Current_Routine As New Diagnostics.StackTrace
         ' Frame 0 is this method, so the tag reads like "{...->SEZ_FILE->SHOW_FILE_LIST}", with
         ' namespace dots turned into "->".
-        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name & "}"
         If Verboso Then SEZ_LOG.SUBROUTINE(Nome_Routine)
 
         Dim L As Integer = 0
@@ -434,7 +434,7 @@ Public Class SEZ_FILE
     ''' </summary>
     Public Shared Function CHK_ERROR(Optional Verboso As Boolean = True) As Integer
         Dim Current_Routine As New Diagnostics.StackTrace
-        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name & "}"
         If Verboso Then SEZ_LOG.SUBROUTINE(Nome_Routine)
         Dim ERROR_CODE As Integer = 0
         Dim L As Integer = 0
@@ -604,7 +604,7 @@ Public Class SEZ_FILE
 
         If Silent = True Then Verboso = False
         Dim Current_Routine As New Diagnostics.StackTrace
-        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name & "}"
 
         Dim L As Integer = 0
         Dim lingua(6, 1) As String
@@ -760,7 +760,7 @@ Public Class SEZ_FILE
         STATUS_TOTAL_FILES = 0
 
         Dim Current_Routine As New Diagnostics.StackTrace
-        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(Nome_Routine)
 
         Dim lingua(6, 25) As String
@@ -865,7 +865,7 @@ Public Class SEZ_FILE
     End Function
     Public Shared Sub FILE_EXECUTE(File_Da_Eseguire As String)
         Dim Current_Routine As New Diagnostics.StackTrace
-        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(Nome_Routine & " -> " & File_Da_Eseguire)
 
         Try
@@ -881,7 +881,7 @@ Public Class SEZ_FILE
     ''' </summary>
     Public Shared Function FILE_COPY(File_Origine As String, File_Destinazione As String, Optional Sovrascrivi_Destinazione As Boolean = False, Optional Lingua As Byte = 1, Optional Modalita_Errore As Boolean = False) As Long
         Dim Current_Routine As New Diagnostics.StackTrace
-        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name & "}"
 
         Dim test_stop As Boolean = True
         Dim contatore As Long = 0
@@ -1017,7 +1017,7 @@ Public Class SEZ_FILE
     ''' </summary>
     Public Shared Function FILE_CUT(File_Origine As String, File_Destinazione As String, Optional Sovrascrivi_Destinazione As Boolean = False, Optional Lingua As Byte = 1, Optional Modalita_Errore As Boolean = False) As Long
         Dim Current_Routine As New Diagnostics.StackTrace
-        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name & "}"
 
         Dim test_stop As Boolean = True
         Dim contatore As Long = 0
@@ -1129,7 +1129,7 @@ Public Class SEZ_FILE
     ''' </summary>
     Public Shared Function FILE_RECICLE(File_Origine As String) As Long
         Dim Current_Routine As New Diagnostics.StackTrace
-        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name & "}"
 
         Progresso_Parziale(0, 1)
         Dim test_stop As Boolean = True
@@ -1178,7 +1178,7 @@ Public Class SEZ_FILE
     ''' </summary>
     Public Shared Function FILE_KILL(File_Origine As String) As Long
         Dim Current_Routine As New Diagnostics.StackTrace
-        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name & "}"
 
         Progresso_Parziale(0, 1)
         Dim test_stop As Boolean = True
@@ -1225,7 +1225,7 @@ Public Class SEZ_FILE
     ''' </summary>
     Public Shared Function CHK_DISK_SPACE(Optional Verboso As Boolean = True) As Integer
         Dim Current_Routine As New Diagnostics.StackTrace
-        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim Nome_Routine As String = "{" & Replace(Current_Routine.GetFrame(0).GetMethod().ReflectedType.ToString, ".", "->") & "->" & Current_Routine.GetFrame(0).GetMethod.Name & "}"
         If Verboso Then SEZ_LOG.SUBROUTINE(Nome_Routine)
 
         Dim lingua(6, 25) As String

@@ -10,7 +10,7 @@ Public Class SEZ_FOLD
         Dim st As New StackTrace
         ' Builds the caller tag from stack frame 0, turning dots into arrows: a type Ns.SEZ_FOLD
         ' and method LOAD give "{Ns->SEZ_FOLD->LOAD}".
-        Dim s_Sub As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim s_Sub As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(s_Sub)
         '##############################################################################################################################
         '*****************************************************   ELENCO CARTELLE   *****************************************************
@@ -32,7 +32,7 @@ Public Class SEZ_FOLD
     Public Shared Function DESTINATION_CHK_ERROR(ByVal Cartella As String, ByVal Verboso As Boolean) As Integer
 
         Dim st As New StackTrace
-        Dim s_Sub As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim s_Sub As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}"
         ' With Verboso False nothing is logged and no dialog is shown, but the same codes are
         ' returned and the stop check still runs.
         If Verboso = True Then SEZ_LOG.SUBROUTINE(s_Sub)
@@ -488,7 +488,7 @@ Public Class SEZ_FOLD
     Public Shared Function SOURCES_CHECK_ERROR(ByVal Cartella As String, ByVal Verboso As Boolean) As Integer
 
         Dim st As New StackTrace
-        Dim s_Sub As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim s_Sub As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}"
         If Verboso = True Then SEZ_LOG.SUBROUTINE(s_Sub)
 
         Dim mError As Integer = 0
@@ -927,7 +927,7 @@ Public Class SEZ_FOLD
     Public Shared Function ADD_SOURCE() As Boolean
 
         Dim st As New StackTrace
-        Dim s_Sub As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim s_Sub As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(s_Sub)
 
         Dim i As Integer = 0
@@ -1007,7 +1007,7 @@ Public Class SEZ_FOLD
     Public Shared Function REMOVE_SOURCE() As Boolean
 
         Dim st As New StackTrace
-        Dim s_Sub As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim s_Sub As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(s_Sub)
 
 
@@ -1060,7 +1060,7 @@ Public Class SEZ_FOLD
     Public Shared Function OPEN(ByVal Path As String)
 
         Dim st As New StackTrace
-        Dim s_Sub As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim s_Sub As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(s_Sub)
 
         Dim i As Integer = 0
@@ -1098,7 +1098,7 @@ Public Class SEZ_FOLD
     Public Shared Function REMOVE_ALL() As Boolean
 
         Dim st As New StackTrace
-        Dim s_Sub As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim s_Sub As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(s_Sub)
 
         Dim i As Integer = 0
@@ -1150,7 +1150,7 @@ Public Class SEZ_FOLD
     Public Shared Function SET_DESTINATION() As Byte
 
         Dim st As New StackTrace
-        Dim s_Sub As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim s_Sub As String = "{" & Replace(st.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & st.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(s_Sub)
 
         ' Kept so a rejected choice can put the previous destination back on the label.

@@ -8,7 +8,7 @@ Public Class SEZ_JOB
     ''' </summary>
     Public Shared Sub SET_VAR(Verboso As Boolean, name As String)
         Dim stack As New System.Diagnostics.StackTrace
-        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name & "}"
         If Verboso Then SEZ_LOG.SUBROUTINE(routine)
 
         With Main
@@ -118,7 +118,7 @@ Public Class SEZ_JOB
     ''' </summary>
     Public Shared Function SAVE(path As String) As Boolean
         Dim stack As New System.Diagnostics.StackTrace
-        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(routine)
 
         Dim message(6, 0) As String
@@ -176,7 +176,7 @@ Public Class SEZ_JOB
     ''' </summary>
     Public Shared Function LOAD(path As String) As Boolean
         Dim stack As New System.Diagnostics.StackTrace
-        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(routine & " -> " & path)
 
         If path = "" Then path = Default_Path_JOB
@@ -273,7 +273,7 @@ Public Class SEZ_JOB
     ''' </summary>
     Public Shared Function DEFAULT_VALUE(Verboso As Boolean) As Boolean
         Dim stack As New System.Diagnostics.StackTrace
-        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(routine)
 
         Dim domanda(6, 0) As String
@@ -324,7 +324,7 @@ Public Class SEZ_JOB
     ''' </summary>
     Public Shared Function SNIFF(Verboso As Boolean) As Byte
         Dim stack As New System.Diagnostics.StackTrace
-        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name & "}"
         If Verboso Then SEZ_LOG.SUBROUTINE(routine)
 
         FULL_SCAN(False, True)
@@ -356,7 +356,7 @@ Public Class SEZ_JOB
     ''' </summary>
     Public Shared Sub START(Verboso As Boolean)
         Dim stack As New System.Diagnostics.StackTrace
-        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name & "}"
         If Verboso Then SEZ_LOG.SUBROUTINE(routine)
 
         Dim message(6, 1) As String

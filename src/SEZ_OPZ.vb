@@ -8,7 +8,7 @@ Public Class SEZ_OPZ
         Dim stack As New System.Diagnostics.StackTrace
         ' Builds the caller tag from the current stack frame. For type MoveBOT_2020.SEZ_OPZ and
         ' method LOAD it gives "{MoveBOT_2020->SEZ_OPZ->LOAD}".
-        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(routine)
         Select Case Commons.OPZ_Linguaggio
             Case 0
@@ -164,7 +164,7 @@ Public Class SEZ_OPZ
     ''' </summary>
     Public Shared Sub SHOW()
         Dim stack As New System.Diagnostics.StackTrace
-        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(routine)
         SEZ_LOG.LINE(ChrW(&H2501), 60, 0)
         SEZ_LOG.WRITE("<OPZ_Linguaggio                  > :" & Commons.SHOW_LNG)
@@ -197,7 +197,7 @@ Public Class SEZ_OPZ
     ''' <param name="Verbose">Add or Not logging to the procedure.</param>
     Public Shared Sub LOAD(Optional ByVal Verbose As Boolean = True)
         Dim stack As New System.Diagnostics.StackTrace
-        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(routine)
         ' CREATE ends by calling LOAD itself, so when the file is missing the options are read and
         ' applied twice: once inside CREATE and again by the lines below.
@@ -281,7 +281,7 @@ Public Class SEZ_OPZ
     ''' <param name="Verbose">Add or Not logging to the procedure.</param>
     Public Shared Function SAVE(Optional ByVal Verbose As Boolean = True)
         Dim stack As New System.Diagnostics.StackTrace
-        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(routine)
 
         Dim i As Integer = 0
@@ -335,7 +335,7 @@ Public Class SEZ_OPZ
     ''' </summary>
     Public Shared Function DEFAULT_VALUE(Optional Verboso As Boolean = True) As Boolean
         Dim stack As New System.Diagnostics.StackTrace
-        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(routine)
 
         Dim i As Integer
@@ -384,7 +384,7 @@ Public Class SEZ_OPZ
     ''' </summary>
     Public Shared Sub CREATE()
         Dim stack As New System.Diagnostics.StackTrace
-        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name.ToString & "}"
+        Dim routine As String = "{" & Replace(stack.GetFrame(0).GetMethod.ReflectedType.ToString, ".", "->") & "->" & stack.GetFrame(0).GetMethod.Name & "}"
         SEZ_LOG.SUBROUTINE(routine)
         ' Passing False skips the question, so the file is written without asking the user.
         DEFAULT_VALUE(False)    'Creo il file delle opzioni

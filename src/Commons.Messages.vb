@@ -167,12 +167,12 @@ Partial Module Commons
             ' counted. For example, a tree with 3 files at the top and 2 in one subfolder adds 5
             ' to the total.
             Dim files As FileInfo() = dir.GetFiles("*.*", SearchOption.TopDirectoryOnly)
-            For Each file In files
+            For Each fileInfo In files
                 STATUS_N_File_Origine += 1
                 ' String copy of the running count for the mini monitor, refreshed on every file.
                 MONITOR_Num_File = STATUS_N_File_Origine.ToString
 
-                Main.RegistroListBox.Items.Add(file)
+                Main.RegistroListBox.Items.Add(fileInfo)
             Next
         Catch ex As Exception
             Main.RegistroListBox.Items.Add(ex.Message)

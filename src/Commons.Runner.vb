@@ -42,6 +42,7 @@ Partial Module Commons
             Sovrascrizione_CFG = False
         End If
         STATUS_Byte_Elab_CORRENTI = 0
+        STATUS_Byte_Elab_TEMP = 0
         STATUS_Byte_Elab_TOTALI = 0
         ' The progress bar total is the summed source size, while the current value is built from
         ' the returned bytes.

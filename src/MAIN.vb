@@ -99,8 +99,8 @@ Partial Public Class Main
 
     ''' <summary>
     ''' The bytes handled since the last tick, per second, and their average. SET_START zeroes
-    ''' STATUS_SPEED_AVG: a new job starts a new average. The runner restarts its byte count from 0
-    ''' at each cycle, so a drop counts as no speed.
+    ''' STATUS_SPEED_AVG: a new job starts a new average. The runner restarts its byte count and
+    ''' STATUS_Byte_Elab_TEMP from 0 at each cycle; a drop counts as no speed.
     ''' </summary>
     Private Sub Timer_SpeedCalc_Tick(sender As Object, e As EventArgs) Handles Timer_SpeedCalc.Tick
         If STATUS_SPEED_AVG = 0 Then STATUS_SPEED_SUM = 0 : STATUS_SPEED_CNT = 0

@@ -65,6 +65,34 @@ Public Class RunnerTests
         Assert.Equal("gamma", File.ReadAllText(Dest(Files(2))))
     End Sub
 
+    ' The speed timer's ticks of a second cycle, up to one more tick after it, measure that cycle's
+    ' bytes: the first cycle's last count does not hide them.
+    <Fact>
+    Public Sub A_second_cycle_has_a_speed_above_zero()
+        Dim Velocita As Double = 0, Ticks As Integer = 0
+        Dim Misura As EventHandler = Sub()
+                                         Velocita = Math.Max(Velocita, STATUS_SPEED_Calc)
+                                         Ticks += 1
+                                     End Sub
+        ' The runner stops the timer at its end: one more tick, pumped as the window does.
+        Dim Ancora As Action = Sub()
+                                   Dim Prima As Integer = Ticks, Limite As Date = Now.AddSeconds(30)
+                                   SEZ_TIME.SPEED_CALCULATION_START()
+                                   Do While Ticks = Prima AndAlso Now < Limite : Application.DoEvents() : Loop
+                                   SEZ_TIME.SPEED_CALCULATION_STOP()
+                               End Sub
+        Dim Timer As Timer = MoveBOT_2020.My.MyProject.Forms.Main.Timer_SpeedCalc
+        AddHandler Timer.Tick, Misura
+        Try
+            Run("COP") : Ancora()
+            Velocita = 0
+            Run("COP") : Ancora()
+        Finally
+            RemoveHandler Timer.Tick, Misura
+        End Try
+        Assert.True(Velocita > 0)
+    End Sub
+
     <Fact>
     Public Sub Move_leaves_only_the_destination()
         Dim Prima As Byte() = File.ReadAllBytes(Path.Combine(Src, Files(1)))
